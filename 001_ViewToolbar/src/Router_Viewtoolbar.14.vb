@@ -1,0 +1,204 @@
+Partial Public Class Router_Viewtoolbar
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Adds one fanout route per line object that has a net, from its position to the offset point
+    ''' on DRILL_END, in the layout tool.
+    ''' </summary>
+    Private Sub fanout_autolayout()
+        Dim objs
+        Dim VIA_Obj
+        Dim VIA_OBJ2
+        Dim FSO
+        Dim PADX
+        Dim PADY
+        Dim f1
+        Dim f2
+
+        objs = CType(layout_doc, PowerPCB.IPowerPCBDoc).GetObjects(PowerPCB.PPcbObjectType.ptPPCBLine, "", True)
+        For Each VIA_Obj In objs
+
+
+            If VIA_Obj.net IsNot Nothing Then
+                PADX = VIA_Obj.positionx
+                PADY = VIA_Obj.positiony
+                f1 = PADX + fanout_offset_1X
+                f2 = PADY + fanout_offset_1Y
+                FSO = CreateObject("scripting.filesystemobject")
+                ' The file is overwritten for every line object, then closed before RunMacro, so
+                ' each run sees only the current object's route.
+                VIA_OBJ2 = FSO.createtextfile("C:\fanout.mcr", True)
+                VIA_OBJ2.writeline("MACRO Macro1")
+                VIA_OBJ2.writeline("VERSION 2.0")
+                VIA_OBJ2.writeline("KEY")
+                VIA_OBJ2.writeline("DATE 10/20/2004, 22:31")
+                VIA_OBJ2.writeline("DESCRIPTION ")
+                VIA_OBJ2.writeline("BEGIN")
+
+                VIA_OBJ2.writeline("MODE MOUSEMOVE COMPRESS")
+                VIA_OBJ2.writeline("MODE PROMPT RECORD")
+                VIA_OBJ2.writeline("MODE COORDINATE ABSOLUTE")
+                VIA_OBJ2.writeline("SETTING DRC TRUEOFF")
+                VIA_OBJ2.writeline("SETTING UNIT MILLIMETER")
+                VIA_OBJ2.writeline("SETTING PICKRADIUS 1")
+                VIA_OBJ2.writeline("PARAMETER INTEGER 3701 1 # UndoRedoAvailableParameterID")
+                ' The pointer events at the object's position set the route start before COMMAND
+                ' 290 (CLI_ADD_ROUTE) begins the route.
+                VIA_OBJ2.writeline("POINTER MouseMove " & PADX & " " & PADY)
+                VIA_OBJ2.writeline("POINTER Button1Down " & PADX & " " & PADY)
+                VIA_OBJ2.writeline("POINTER Button1Select " & PADX & " " & PADY)
+                VIA_OBJ2.writeline("POINTER Button1DoubleClick " & PADX & " " & PADY)
+
+                VIA_OBJ2.writeline("COMMAND 290 # CLI_ADD_ROUTE")
+                VIA_OBJ2.writeline("PARAMETER INTEGER 40 30 # QueryDlgParameterID")
+                VIA_OBJ2.writeline("MODE MOUSEMOVE NOCOMPRESS")
+                VIA_OBJ2.writeline("PARAMETER INTEGER 3701 0 # UndoRedoAvailableParameterID")
+                VIA_OBJ2.writeline("PARAMETER STRING 45 "" l" & DRILL_END & """ # UserModelessCmdParameterID")
+                ' The end point is the start shifted by the offsets, e.g. start (10, 5) with
+                ' offsets (1.5, -2) ends at (11.5, 3), in absolute millimetres as set above.
+                VIA_OBJ2.writeline("POINTER MouseMove " & f1 & " " & f2)
+
+                VIA_OBJ2.writeline("POINTER Button1Down " & f1 & " " & f2)
+                VIA_OBJ2.writeline("POINTER Button1Select " & f1 & " " & f2)
+                ' DRILL_END is both the layer name after "l" above and the current layer here, so
+                ' it must be a layer number.
+                VIA_OBJ2.writeline("PARAMETER INTEGER 12 " & DRILL_END & " # CurrentLayerParameterID")
+                VIA_OBJ2.writeline("COMMAND 292 # CLI_END")
+                VIA_OBJ2.writeline("END")
+                VIA_OBJ2.close
+                CType(layout_App, PowerPCB.IPowerPCBApp).RunMacro("C:\fanout.mcr", "Macro1")
+
+                FSO = CreateObject("scripting.filesystemobject")
+                ' Run after each fanout macro, this macro has nothing between BEGIN and END.
+                VIA_OBJ2 = FSO.createtextfile("C:\dummy.mcr", True)
+                VIA_OBJ2.writeline("MACRO Macro1")
+                VIA_OBJ2.writeline("VERSION 2.0")
+                VIA_OBJ2.writeline("KEY")
+                VIA_OBJ2.writeline("DATE 10/20/2004, 22:31")
+                VIA_OBJ2.writeline("DESCRIPTION ")
+                VIA_OBJ2.writeline("BEGIN")
+                VIA_OBJ2.writeline("END")
+                VIA_OBJ2.close
+                CType(layout_App, PowerPCB.IPowerPCBApp).RunMacro("C:\dummy.mcr", "Macro1")
+
+
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Same fanout as fanout_autolayout, but through the router tool's macro language.
+    ''' </summary>
+    Private Sub fanout_autorouter()
+        Dim objs
+        Dim VIA_Obj
+        Dim VIA_OBJ2
+        Dim FSO
+        Dim padx
+        Dim pady
+        Dim f1
+        Dim f2
+
+        objs = CType(router_doc, BlazeRouter.IBlazeRouterDocument).GetObjects(BlazeRouter.BlazeObjectType.bzObjTypeLine, "", True)
+
+        For Each VIA_Obj In objs
+            If VIA_Obj.net IsNot Nothing Then
+                padx = VIA_Obj.positionx
+                pady = VIA_Obj.positiony
+                f1 = padx + fanout_offset_1X
+                f2 = pady + fanout_offset_1Y
+                FSO = CreateObject("scripting.filesystemobject")
+                VIA_OBJ2 = FSO.createtextfile("C:\fanout.mcr", True)
+                ' Each coordinate carries an "mm" suffix because this macro sets no unit.
+                VIA_OBJ2.writeline("Application.ExecuteCommand(""Select"", " & padx & "mm, " & pady & "mm)")
+                VIA_OBJ2.writeline("Application.ExecuteCommand(""Pan To Center"", " & padx & "mm, " & pady & "mm)")
+                VIA_OBJ2.writeline("Application.ExecuteCommand(""Interactive Route"",  " & padx & "mm, " & pady & "mm)")
+                VIA_OBJ2.writeline("MainView.MouseMove( " & f1 & "mm, " & f2 & "mm)")
+                VIA_OBJ2.writeline(" Application.ExecuteCommand(""Add Corner While Routing"")")
+                VIA_OBJ2.writeline("Application.ExecuteCommand(""Set Layer"", " & DRILL_END & ")")
+                VIA_OBJ2.writeline(" Application.ExecuteCommand(""End Routing"")")
+                VIA_OBJ2.close
+                CType(router_App, BlazeRouter.IBlazeRouterApplication).RunMacro("C:\fanout.mcr", "Macro1")
+            End If
+            On Error Resume Next
+        Next
+        On Error GoTo 0
+    End Sub
+
+
+    Private Sub fanout_auto2()
+        Dim objs
+        Dim VIA_Obj
+        Dim padx
+        Dim pady
+        Dim f1
+        Dim f2
+
+        objs = CType(layout_doc, PowerPCB.IPowerPCBDoc).GetObjects(PowerPCB.PPcbObjectType.ptPPCBLine, "", True)
+
+        For Each VIA_Obj In objs
+            If VIA_Obj.net IsNot Nothing Then
+                padx = VIA_Obj.positionx
+                pady = VIA_Obj.positiony
+                f1 = padx + fanout_offset_1X
+                f2 = pady + fanout_offset_1Y
+                router_doc.Preference("interativemode") = False
+
+                ' The order matters: start point, command 290, end point, layer 12, then command
+                ' 292, the same numbers the recorded macro marks as CLI_ADD_ROUTE,
+                ' CurrentLayerParameterID and CLI_END.
+                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(45, "s " & padx & " " & pady)
+                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessCommand(290)
+                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(45, "s " & f1 & " " & f2)
+                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(12, DRILL_END)
+                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessCommand(292)
+
+            End If
+        Next
+
+    End Sub
+    ''--------------------------------------
+    Private Sub CheckBox_Pads_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox_Pads.CheckedChanged
+        ' Layoutswitch picks the tool: the layout tool takes direct commands and the router tool
+        ' takes a generated macro.
+        Dim VIA_OBJ2
+        Dim FSO
+        If Layoutswitch.Checked = True Then
+            ' While this flag is set the layout tool gets no commands, though Time_used still
+            ' counts the change.
+            If disable_button_change = False Then
+                CType(layout_App, PowerPCB.IPowerPCBApp).set_Preference("InteractiveMode", False)
+                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessCommand(131)
+                If (CheckBox_Pads.Checked = True) Then
+                    CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(3406, "343 1")
+                Else
+                    CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(3406, "343 0")
+                End If
+                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(3401, "")
+                ' Interactive mode is set back to True here, not to whatever it was before.
+                CType(layout_App, PowerPCB.IPowerPCBApp).set_Preference("InteractiveMode", True)
+            End If
+        Else
+            FSO = CreateObject("scripting.filesystemobject")
+            ' The file sits beside the executable and is rewritten on every toggle.
+            VIA_OBJ2 = FSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+
+            VIA_OBJ2.writeline("Application.OpenOptionsDialog()")
+            VIA_OBJ2.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+            VIA_OBJ2.writeline("DlgRoutingOptions.OnGapChange()")
+            VIA_OBJ2.writeline("DlgOptions.ActiveTab = ""Display""")
+            If CheckBox_Pads.Checked = True Then
+                VIA_OBJ2.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""1""")
+            Else
+                VIA_OBJ2.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""0""")
+            End If
+            VIA_OBJ2.writeline("DlgOptions.Ok.Click()")
+            VIA_OBJ2.close
+            CType(router_App, BlazeRouter.IBlazeRouterApplication).RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
+        End If
+        ' Time_used is kept as text, so it must parse as a number for this increment to work.
+        Time_used = CStr(CDbl(Time_used) + 1)
+    End Sub
+
+
+End Class

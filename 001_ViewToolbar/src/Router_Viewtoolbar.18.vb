@@ -1,0 +1,92 @@
+Option Explicit
+Imports Microsoft.VisualBasic
+Imports Microsoft.Win32
+Imports System.Math
+Imports System.IO.Directory
+Imports System
+Imports System.IO.File
+Imports System.Drawing
+Imports System.Convert
+Imports System.Char
+Imports System.Data.OleDb
+Imports Microsoft.VisualBasic.FileIO.FileSystem
+
+
+Partial Public Class Router_Viewtoolbar
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+#End Region
+
+
+    Private Sub Verify_design_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Verify_design.Click
+
+        ' When the layout switch is checked, the command goes straight to the layout editor.
+        ' Otherwise a macro file is written for the router.
+        If Layoutswitch.Checked Then
+
+            layout_App.ProcessCommand(183)
+
+        Else
+
+
+            Dim nm, fs As Object
+
+            Dim strmacroFile As String
+
+
+            strmacroFile = Application.StartupPath + "\viewtoolbar.MCR"
+
+            fs = CreateObject("scripting.filesystemobject")
+
+            ' Passing True overwrites any existing file, so each click replaces the previous
+            ' macro.
+            nm = fs.createtextfile(Application.StartupPath + "\viewtoolbar.MCR", True)
+
+            nm.writeline("Application.ExecuteCommand(""Verify Design"")")
+
+
+            ' The file is closed before RunMacro so the written lines are flushed to disk first.
+            nm.close()
+
+            router_App.RunMacro(strmacroFile, "Macro1")
+        End If
+    End Sub
+
+    Private Sub Preferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Preferences.Click
+
+        If Layoutswitch.Checked Then
+
+            layout_App.ProcessCommand(968)
+
+        Else
+
+
+            Dim nm, fs As Object
+
+            Dim strmacroFile As String
+
+
+            strmacroFile = Application.StartupPath + "\viewtoolbar.MCR"
+
+            fs = CreateObject("scripting.filesystemobject")
+
+            nm = fs.createtextfile(Application.StartupPath + "\viewtoolbar.MCR", True)
+
+            nm.writeline("Application.OpenOptionsDialog()")
+
+            ' Chr(34) wraps Global in double quotes inside the macro text.
+            nm.writeline("DlgOptions.ActiveTab = " + Chr(34) + "Global" + Chr(34))
+
+
+            nm.close()
+
+            router_App.RunMacro(strmacroFile, "Macro1")
+
+        End If
+
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,13 @@
+namespace BlazeRouter {
+    using System;
+    using System.Runtime.InteropServices;
+    using System.Runtime.CompilerServices;
+    
+    
+    /// <summary>
+    /// Delegate BlazeRouter._BlazeRouterRouterEvents_ResumeEventHandler
+    /// </summary>
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
+    public delegate void _BlazeRouterRouterEvents_ResumeEventHandler();
+}
