@@ -15,7 +15,7 @@ Partial Public Class Router_Viewtoolbar
         Dim f1
         Dim f2
 
-        objs = CType(layout_doc, PowerPCB.IPowerPCBDoc).GetObjects(PowerPCB.PPcbObjectType.ptPPCBLine, "", True)
+        objs = CType(layout_doc, PowerPCB.IPowerPCBDoc).GetObjects(PowerPCB.PPcbObjectType.ppcbObjectTypePin, "", True)
         For Each VIA_Obj In objs
 
 
@@ -99,7 +99,7 @@ Partial Public Class Router_Viewtoolbar
         Dim f1
         Dim f2
 
-        objs = CType(router_doc, BlazeRouter.IBlazeRouterDocument).GetObjects(BlazeRouter.BlazeObjectType.bzObjTypeLine, "", True)
+        objs = CType(router_doc, BlazeRouter.IBlazeRouterDocument).GetObjects(BlazeRouter.BlazeObjectType.blazeObjectTypePin, "", True)
 
         For Each VIA_Obj In objs
             If VIA_Obj.net IsNot Nothing Then
@@ -134,7 +134,7 @@ Partial Public Class Router_Viewtoolbar
         Dim f1
         Dim f2
 
-        objs = CType(layout_doc, PowerPCB.IPowerPCBDoc).GetObjects(PowerPCB.PPcbObjectType.ptPPCBLine, "", True)
+        objs = CType(layout_doc, PowerPCB.IPowerPCBDoc).GetObjects(PowerPCB.PPcbObjectType.ppcbObjectTypePin, "", True)
 
         For Each VIA_Obj In objs
             If VIA_Obj.net IsNot Nothing Then

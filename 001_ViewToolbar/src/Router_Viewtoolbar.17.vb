@@ -24,11 +24,11 @@ Partial Public Class Router_Viewtoolbar
             ' The match on the combo text is exact and case sensitive. "mm", "Mils" and "Inch" map
             ' to the router's "Millimeters", "Mils" and "Inches".
             If Units_toggle.Text = "mm" Then
-                layout_doc.unit = PowerPCB.PPcbUnit.ePPcbMillimeter
+                layout_doc.unit = PowerPCB.PPcbUnit.ppcbUnitMetric
             ElseIf Units_toggle.Text = "Mils" Then
-                layout_doc.unit = PowerPCB.PPcbUnit.ePPcbMil
+                layout_doc.unit = PowerPCB.PPcbUnit.ppcbUnitMils
             ElseIf Units_toggle.Text = "Inch" Then
-                layout_doc.unit = PowerPCB.PPcbUnit.ePPcbInch
+                layout_doc.unit = PowerPCB.PPcbUnit.ppcbUnitInch
             End If
         Else
             If Units_toggle.Text = "mm" Then
@@ -105,7 +105,7 @@ Partial Public Class Router_Viewtoolbar
 
         If Layoutswitch.Checked = True Then
             Dim objmultiple As Object
-            objmultiple = layout_doc.GetObjects(PowerPCB.PPcbObjectType.ePPcbAny, "", True)
+            objmultiple = layout_doc.GetObjects(PowerPCB.PPcbObjectType.ppcbObjectTypeAll, "", True)
             ' The first count check stops before the loop when nothing at all is returned.
             If objmultiple.count = 0 Then
                 MsgBox("No Net,Route Or Pin Selected")
@@ -116,7 +116,7 @@ Partial Public Class Router_Viewtoolbar
                 ' message.
                 For Each temp In objmultiple
 
-                    If temp.ObjectType = PowerPCB.PPcbObjectType.ePPcbTrackObj Then
+                    If temp.ObjectType = PowerPCB.PPcbObjectType.ppcbObjectTypeRouteSegment Then
                         num = num + 1
 
                         ' A track is checked on its own Connections. A net, pin or connection is
@@ -135,7 +135,7 @@ Partial Public Class Router_Viewtoolbar
 
                         Next a
 
-                    ElseIf temp.ObjectType = PowerPCB.PPcbObjectType.ePPcbNet Then
+                    ElseIf temp.ObjectType = PowerPCB.PPcbObjectType.ppcbObjectTypeNet Then
                         If Not temp.Net Is Nothing Then
                             num = num + 1
 
@@ -158,7 +158,7 @@ Partial Public Class Router_Viewtoolbar
                             MsgBox("No Net On Selected Object")
                             Exit Sub
                         End If
-                    ElseIf temp.ObjectType = PowerPCB.PPcbObjectType.ePPcbPinObj Then
+                    ElseIf temp.ObjectType = PowerPCB.PPcbObjectType.ppcbObjectTypePin Then
                         If Not temp.Net Is Nothing Then
                             num = num + 1
 
@@ -177,7 +177,7 @@ Partial Public Class Router_Viewtoolbar
                             MsgBox("No Net On Selected Object")
                             Exit Sub
                         End If
-                    ElseIf temp.ObjectType = PowerPCB.PPcbObjectType.ePPcbConnection Then
+                    ElseIf temp.ObjectType = PowerPCB.PPcbObjectType.ppcbObjectTypeConnection Then
                         If Not temp.Net Is Nothing Then
                             num = num + 1
 

@@ -396,11 +396,11 @@ Partial Public Class Router_Viewtoolbar
                 Units_toggle.Text = "Mils"
             End If
 
-            If router_doc.Unit = BlazeRouter.BlazeUnitType.blazeUnitInches Then
+            If router_doc.Unit = BlazeRouter.BlazeUnitType.blazeUnitInch Then
                 Units_toggle.Text = "Inch"
             End If
 
-            If router_doc.Unit = BlazeRouter.BlazeUnitType.blazeUnitMillimeters Then
+            If router_doc.Unit = BlazeRouter.BlazeUnitType.blazeUnitMetric Then
                 Units_toggle.Text = "mm"
             End If
 
@@ -429,7 +429,7 @@ Partial Public Class Router_Viewtoolbar
     ''' The layout_doc parameter hides the field of the same name. Enable_layers reads the field,
     ''' not this argument.
     ''' </summary>
-    Private Sub layout_App_OpenDocument(ByVal layout_doc As PowerPCB.Document)
+    Private Sub layout_App_OpenDocument(ByVal layout_doc As PowerPCB.Document) Handles layout_App.OpenDocument
         ' The loading indicators are shown before the layer work starts and hidden again once it
         ' finishes.
         Toggle1_button.Visible = False
@@ -453,7 +453,7 @@ Partial Public Class Router_Viewtoolbar
     ''' <summary>
     ''' Resets the toolbar to its not-connected state when the layout program closes.
     ''' </summary>
-    Private Sub layout_App_quit()
+    Private Sub layout_App_quit() Handles layout_App.Quit
         ' Both quit handlers set PanelShown to 0 and move Panels 3 to 5 back to the same position,
         ' 72 pixels down. Any code that reads PanelShown needs to match this reset.
         PanelShown = 0
@@ -478,7 +478,7 @@ Partial Public Class Router_Viewtoolbar
     ''' <summary>
     ''' Same reset as layout_App_quit, but for the router connection.
     ''' </summary>
-    Private Sub router_App_quit()
+    Private Sub router_App_quit() Handles router_App.Quit
         PanelShown = 0
 
         Panel3.Location = New Point(0, 72)

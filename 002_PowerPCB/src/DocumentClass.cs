@@ -5,7 +5,7 @@ namespace PowerPCB
     using System.Runtime.InteropServices;
 
     [Guid("0821EF14-B880-11CF-8268-0020AF937987"), ClassInterface((short) 0), ComSourceInterfaces(typeof(_PowerPCBDocEvents)), TypeLibType((short) 2), ComImport]
-    public class DocumentClass : IPowerPCBDoc, Document, _PowerPCBDocEvents_Event
+    public partial class DocumentClass : IPowerPCBDoc, Document, _PowerPCBDocEvents_Event
     {
         [return: MarshalAs(UnmanagedType.Interface)]
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(11501)]
@@ -41,7 +41,7 @@ namespace PowerPCB
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(11500)]
         public virtual extern void Activate();
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(11503)]
-        public virtual extern void Save();
+        extern void IPowerPCBDoc.Save();
         [DispId(11504), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void SaveAs([In, MarshalAs(UnmanagedType.BStr)] string Name);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(11505)]

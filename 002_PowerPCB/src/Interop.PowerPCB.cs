@@ -8,16 +8,16 @@ namespace PowerPCB
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [ClassInterface(ClassInterfaceType.None)]
     [ComSourceInterfaces("PowerPCB._PowerPCBAppEvents\0\0")]
-    public class ApplicationClass : IPowerPCBApp, Application, _PowerPCBAppEvents_Event
+    public partial class ApplicationClass : IPowerPCBApp, Application, _PowerPCBAppEvents_Event
     {
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(10500)]
         [return: MarshalAs(UnmanagedType.Interface)]
-        public virtual extern Document OpenDocument([MarshalAs(UnmanagedType.BStr), In()]string filename);
+        extern Document IPowerPCBApp.OpenDocument([MarshalAs(UnmanagedType.BStr), In()]string filename);
 
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(10501)]
-        public virtual extern void Quit();
+        extern void IPowerPCBApp.Quit();
 
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(10502)]

@@ -10,11 +10,12 @@ namespace PowerPCB
 		public PowerPCB._PowerPCBAppEvents_QuitEventHandler m_QuitDelegate;
 		public PowerPCB._PowerPCBAppEvents_OpenDocumentEventHandler m_OpenDocumentDelegate;
 		public int m_dwCookie;
-		public void OverwriteLibraryItemPrompt(string name,ref int buttons)
+		public void OverwriteLibraryItemPrompt(string name,out int buttons)
 		{
+			buttons = 0;
 			if (m_OverwriteLibraryItemPromptDelegate != null)
 			{
-				m_OverwriteLibraryItemPromptDelegate(name,ref buttons);
+				m_OverwriteLibraryItemPromptDelegate(name,out buttons);
 				return;
 			}
 		}

@@ -18,10 +18,10 @@ namespace BlazeRouter
         [DispId(10500)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.Interface)]
-        public virtual extern Document OpenDocument([In][MarshalAs(UnmanagedType.BStr)] string filename);
+        extern Document IBlazeRouterApplication.OpenDocument([In][MarshalAs(UnmanagedType.BStr)] string filename);
         [DispId(10501)]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        public virtual extern void Quit();
+        extern void IBlazeRouterApplication.Quit();
         [DispId(10502)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern void RunMacro([In][MarshalAs(UnmanagedType.BStr)] string filename, [In][MarshalAs(UnmanagedType.BStr)] string macroname);
@@ -57,6 +57,11 @@ namespace BlazeRouter
         [MethodImpl(MethodImplOptions.InternalCall)]
         [return: MarshalAs(UnmanagedType.Interface)]
         public virtual extern Document OpenDocumentNoLock([In][MarshalAs(UnmanagedType.BStr)] string filename);
+        public virtual extern Document ActiveDocument { get; }
+        public virtual extern event _BlazeRouterAppEvents_QuitEventHandler Quit;
+        public virtual extern event _BlazeRouterAppEvents_OpenDocumentEventHandler OpenDocument;
+        public virtual extern event _BlazeRouterAppEvents_StandardDialogEventHandler StandardDialog;
+        public virtual extern event _BlazeRouterAppEvents_ProgressChangeEventHandler ProgressChange;
     }
 
     [ClassInterface(ClassInterfaceType.None)]
@@ -69,6 +74,9 @@ namespace BlazeRouter
         [DispId(46014)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern void SetCheckingBox([In] int left, [In] int top, [In] int right, [In] int bottom);
+        public virtual extern event _BlazeRouterCheckerEvents_CheckingCompleteEventHandler CheckingComplete;
+        public virtual extern event _BlazeRouterCheckerEvents_PassStartedEventHandler PassStarted;
+        public virtual extern event _BlazeRouterCheckerEvents_PassCompleteEventHandler PassComplete;
     }
 
     [ComImport]
@@ -103,7 +111,7 @@ namespace BlazeRouter
         public virtual extern void SelectObjects([In] BlazeObjectType Type = BlazeObjectType.blazeObjectTypeAll, [In][MarshalAs(UnmanagedType.BStr)] string value = "", [In] bool bSelect = true);
         [DispId(11503)]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        public virtual extern void Save();
+        extern void IBlazeRouterDocument.Save();
         [DispId(11551)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern void SaveAs([In][MarshalAs(UnmanagedType.BStr)] string Name);
@@ -125,6 +133,12 @@ namespace BlazeRouter
         [DispId(11559)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern void SaveAsNoLock([In][MarshalAs(UnmanagedType.BStr)] string Name);
+        public virtual extern BlazeUnitType Unit { get; }
+        extern object Document.this[string name] { get; set; }
+        public virtual extern event _BlazeRouterDocEvents_SelectionChangeEventHandler SelectionChange;
+        public virtual extern event _BlazeRouterDocEvents_SaveEventHandler Save;
+        public virtual extern event _BlazeRouterDocEvents_RoutingLimitEventHandler RoutingLimit;
+        public virtual extern event _BlazeRouterDocEvents_SecurityLimitEventHandler SecurityLimit;
     }
 
     [Guid("DD7B1202-7A37-11D2-B1B5-000000000000")]
@@ -449,7 +463,7 @@ namespace BlazeRouter
 
         public void Dispose()
         {
-            this.Finalize();
+            this.GetType().GetMethod("Finalize", BindingFlags.Instance | BindingFlags.NonPublic).Invoke((object) this, (object[]) null);
             GC.SuppressFinalize((object) this);
         }
     }

@@ -351,6 +351,11 @@ namespace BlazeRouter
         [DispIdAttribute(30504)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         public virtual extern void DFT_Audit();
+        public virtual extern event _BlazeRouterRouterEvents_PassCompleteEventHandler PassComplete;
+        public virtual extern event _BlazeRouterRouterEvents_RouteCompleteEventHandler RouteComplete;
+        public virtual extern event _BlazeRouterRouterEvents_PassStartEventHandler PassStart;
+        public virtual extern event _BlazeRouterRouterEvents_PauseEventHandler Pause;
+        public virtual extern event _BlazeRouterRouterEvents_ResumeEventHandler Resume;
     }
     
     [ComImport()]
@@ -411,19 +416,15 @@ namespace BlazeRouter
     }
     
     [ComVisibleAttribute(false)]
-    [TypeLibTypeAttribute(((short)(16)))]
     public delegate void _BlazeRouterAppEvents_OpenDocumentEventHandler([In()] [MarshalAs(UnmanagedType.Interface)] Document Doc);
     
     [ComVisibleAttribute(false)]
-    [TypeLibTypeAttribute(((short)(16)))]
     public delegate void _BlazeRouterAppEvents_ProgressChangeEventHandler([In()] int Percent);
     
     [ComVisibleAttribute(false)]
-    [TypeLibTypeAttribute(((short)(16)))]
     public delegate void _BlazeRouterAppEvents_QuitEventHandler();
     
     [ComVisibleAttribute(false)]
-    [TypeLibTypeAttribute(((short)(16)))]
     public delegate void _BlazeRouterAppEvents_StandardDialogEventHandler([In()] [MarshalAs(UnmanagedType.BStr)] string Question, out BlazeStandardAnswer Answer);
     
     [ComImport()]
@@ -450,15 +451,12 @@ namespace BlazeRouter
     }
     
     [ComVisibleAttribute(false)]
-    [TypeLibTypeAttribute(((short)(16)))]
     public delegate void _BlazeRouterCheckerEvents_CheckingCompleteEventHandler();
     
     [ComVisibleAttribute(false)]
-    [TypeLibTypeAttribute(((short)(16)))]
     public delegate void _BlazeRouterCheckerEvents_PassCompleteEventHandler([In()] int nPass);
     
     [ComVisibleAttribute(false)]
-    [TypeLibTypeAttribute(((short)(16)))]
     public delegate void _BlazeRouterCheckerEvents_PassStartedEventHandler([In()] int nPass);
 }
 #pragma warning restore 1591

@@ -21,8 +21,9 @@ namespace BlazeRouter
 			}
 		}
 
-		public void StandardDialog (System.String a, ref BlazeStandardAnswer b)
+		public void StandardDialog (System.String a, out BlazeStandardAnswer b)
 		{
+			b = BlazeStandardAnswer.blazeDefaultAnswer;
 			if (null != m_StandardDialogDelegate)
 			{
 				m_StandardDialogDelegate (a, out b);
@@ -55,7 +56,7 @@ namespace BlazeRouter
 		}
 	}
 
-	internal sealed class _BlazeRouterAppEvents_EventProvider:_BlazeRouterAppEvents_Event, IDisposable
+	internal sealed partial class _BlazeRouterAppEvents_EventProvider:_BlazeRouterAppEvents_Event, IDisposable
 	{
 		private ComTypes.IConnectionPointContainer m_ConnectionPointContainer;
 		private System.Collections.ArrayList m_aEventSinkHelpers;
@@ -300,7 +301,7 @@ namespace BlazeRouter
 		}
 	}
 
-	internal sealed class _BlazeRouterRouterEvents_EventProvider:_BlazeRouterRouterEvents_Event, IDisposable
+	internal sealed partial class _BlazeRouterRouterEvents_EventProvider:_BlazeRouterRouterEvents_Event, IDisposable
 	{
 		private ComTypes.IConnectionPointContainer m_ConnectionPointContainer;
 		private System.Collections.ArrayList m_aEventSinkHelpers;
@@ -564,7 +565,7 @@ namespace BlazeRouter
 		}
 	}
 
-	internal sealed class _BlazeRouterCheckerEvents_EventProvider:_BlazeRouterCheckerEvents_Event, IDisposable
+	internal sealed partial class _BlazeRouterCheckerEvents_EventProvider:_BlazeRouterCheckerEvents_Event, IDisposable
 	{
 		private ComTypes.IConnectionPointContainer m_ConnectionPointContainer;
 		private System.Collections.ArrayList m_aEventSinkHelpers;

@@ -7,7 +7,6 @@ namespace BlazeRouter {
     /// <summary>
     /// Delegate BlazeRouter._BlazeRouterDocEvents_RoutingLimitEventHandler
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void _BlazeRouterDocEvents_RoutingLimitEventHandler([In()] bool Reached);
 }

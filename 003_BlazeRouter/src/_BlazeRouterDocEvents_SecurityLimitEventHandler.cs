@@ -7,7 +7,6 @@ namespace BlazeRouter {
     /// <summary>
     /// Delegate BlazeRouter._BlazeRouterDocEvents_SecurityLimitEventHandler
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void _BlazeRouterDocEvents_SecurityLimitEventHandler([In()] bool Reached);
 }

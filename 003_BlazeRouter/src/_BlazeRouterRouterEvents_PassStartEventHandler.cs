@@ -7,7 +7,6 @@ namespace BlazeRouter {
     /// <summary>
     /// Delegate BlazeRouter._BlazeRouterRouterEvents_PassStartEventHandler
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void _BlazeRouterRouterEvents_PassStartEventHandler([In()] [MarshalAs(UnmanagedType.Interface)] StrategyPass Pass);
 }

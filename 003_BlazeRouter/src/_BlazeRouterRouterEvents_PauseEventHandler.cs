@@ -7,7 +7,6 @@ namespace BlazeRouter {
     /// <summary>
     /// Delegate BlazeRouter._BlazeRouterRouterEvents_PauseEventHandler
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void _BlazeRouterRouterEvents_PauseEventHandler();
 }

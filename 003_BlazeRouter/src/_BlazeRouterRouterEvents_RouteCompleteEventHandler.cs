@@ -7,7 +7,6 @@ namespace BlazeRouter {
     /// <summary>
     /// Delegate BlazeRouter._BlazeRouterRouterEvents_RouteCompleteEventHandler
     /// </summary>
-    [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComVisible(false)]
     public delegate void _BlazeRouterRouterEvents_RouteCompleteEventHandler();
 }
