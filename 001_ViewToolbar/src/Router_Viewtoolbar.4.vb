@@ -123,7 +123,7 @@ ER1:
                 ' Load.
                 Units_toggle.Items.AddRange(New Object() {"mm", "Mils", "Inch"})
                 DRILL_END_1A.Items.AddRange(New Object() {2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18})
-
+                Me.myinifile.close()
                 Exit Sub
             End If
 

@@ -1,0 +1,56 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: the toolbar opened as Sub Main opens it, its private fields, the files it
+''' writes beside the program, and the modal windows (MsgBox, form2) it raises, closed here.
+''' </summary>
+Module Toolbar
+
+    Public ReadOnly IniPath As String = Application.StartupPath & "\Viewtoolbar.ini"
+    Public ReadOnly MacroPath As String = Application.StartupPath & "\viewtoolbar.MCR"
+
+    Function Open() As Router_Viewtoolbar
+        Dim f As New Router_Viewtoolbar()
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Function Field(owner As Object, name As String) As Object
+        Return owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+    End Function
+
+    Function Form2Of(f As Router_Viewtoolbar) As Form2
+        Return CType(Field(f, "form2"), Form2)
+    End Function
+
+    ''' <summary>
+    ''' Runs action; each modal window it opens is handed to onShown (when given), then closed.
+    ''' Returns the message of each MsgBox, or the title of any other window.
+    ''' </summary>
+    Function Answering(action As Action, Optional onShown As Action(Of Form) = Nothing) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each window As Form In New ArrayList(Application.OpenForms)
+                    If window.Modal AndAlso window.Visible Then
+                        Dim message = window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                        shown.Add(If(message Is Nothing, window.Text, CStr(message.GetValue(window))))
+                        If onShown IsNot Nothing Then onShown(window)
+                        window.Close()
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+        End Try
+        Return shown
+    End Function
+
+End Module
