@@ -224,6 +224,7 @@ Partial Public Class Router_Viewtoolbar
                 If line = "FIXED_COLOR 3" Then
                 End If
             End While
+            myasciifile.close()
 
         End If
 

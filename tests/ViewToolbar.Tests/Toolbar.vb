@@ -18,6 +18,37 @@ Module Toolbar
         Return f
     End Function
 
+    ''' <summary>
+    ''' Forgets the host programs the toolbar attached to, so the next switch makes them anew from
+    ''' the design a test names (the run-time's GetObject keeps each one for the whole process).
+    ''' </summary>
+    Sub ForgetHosts()
+        Dim running = GetType(Router_Viewtoolbar).Assembly.GetType("ViewToolbar.RunningObjects").GetField("running", BindingFlags.NonPublic Or BindingFlags.Static)
+        CType(running.GetValue(Nothing), IDictionary).Clear()
+    End Sub
+
+    ''' <summary>The lines the host stand-ins print while action runs.</summary>
+    Function Printed(action As Action) As String()
+        Dim out = Console.Out
+        Dim captured As New IO.StringWriter()
+        Console.SetOut(captured)
+        Try
+            action()
+        Finally
+            Console.SetOut(out)
+        End Try
+        Return captured.ToString().Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    ''' <summary>Lets the UI thread run until done holds, or two seconds pass.</summary>
+    Sub WaitFor(done As Func(Of Boolean))
+        Dim until = DateTime.Now.AddSeconds(2)
+        While Not done() AndAlso DateTime.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
     Function Field(owner As Object, name As String) As Object
         Return owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
     End Function
