@@ -14,7 +14,7 @@ Public Class PanelTests
     End Sub
 
     ''' <summary>
-    ''' Shows the options dialog as Pref does (Pref itself needs Pads Layout), edits a row of each
+    ''' Shows the options dialog as Pref does (Pref itself needs the layout program attached), edits a row of each
     ''' group, ticks Max Layer Mode as asked and presses Default.
     ''' </summary>
     Private Shared Function PressDefault(f As Router_Viewtoolbar, maxLayerMode As Boolean) As Form2
@@ -58,7 +58,7 @@ Public Class PanelTests
     <Fact>
     Public Sub TogglesStepThePanelsForwardAndBack()
         Dim f = Open()
-        ' Shown as connecting to Pads Layout shows them.
+        ' Shown as attaching to a host program shows them.
         f.Toggle1_button.Visible = True
         f.Toggle2_button.Visible = True
 

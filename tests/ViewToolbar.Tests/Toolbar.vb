@@ -49,8 +49,11 @@ Module Toolbar
         End While
     End Sub
 
+    ''' <summary>A private field; for a WithEvents one, the field VB keeps it in ("_" &amp; name).</summary>
     Function Field(owner As Object, name As String) As Object
-        Return owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+        Dim found = If(owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance),
+                       owner.GetType().GetField("_" & name, BindingFlags.NonPublic Or BindingFlags.Instance))
+        Return found.GetValue(owner)
     End Function
 
     Function Form2Of(f As Router_Viewtoolbar) As Form2
