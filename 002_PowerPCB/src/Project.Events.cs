@@ -1,4 +1,3 @@
-#pragma warning disable 0465 // Finalize() below is the method Dispose() calls, not a destructor
 namespace PowerPCB
 {
 	// Joins the add_X/remove_X methods in Project.cs to the events of the *_Event interfaces.
@@ -8,14 +7,6 @@ namespace PowerPCB
 		event _PowerPCBAppEvents_OverwriteLibraryItemPromptEventHandler _PowerPCBAppEvents_Event.OverwriteLibraryItemPrompt { add { add_OverwriteLibraryItemPrompt(value); } remove { remove_OverwriteLibraryItemPrompt(value); } }
 		event _PowerPCBAppEvents_ProgressChangeEventHandler _PowerPCBAppEvents_Event.ProgressChange { add { add_ProgressChange(value); } remove { remove_ProgressChange(value); } }
 		event _PowerPCBAppEvents_QuitEventHandler _PowerPCBAppEvents_Event.Quit { add { add_Quit(value); } remove { remove_Quit(value); } }
-		// Dispose() in Project.cs calls Finalize(): unadvise every sink and release the connection point.
-		public void Finalize()
-		{
-			if (m_ConnectionPoint == null) return;
-			foreach (PowerPCB._PowerPCBAppEvents_SinkHelper aSinkHelper in m_aEventSinkHelpers) m_ConnectionPoint.Unadvise(aSinkHelper.m_dwCookie);
-			System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
-			m_ConnectionPoint = null;
-		}
 	}
 
 	internal sealed partial class _PowerPCBDocEvents_EventProvider
@@ -24,26 +15,10 @@ namespace PowerPCB
 		event _PowerPCBDocEvents_SaveEventHandler _PowerPCBDocEvents_Event.Save { add { add_Save(value); } remove { remove_Save(value); } }
 		event _PowerPCBDocEvents_SecurityLimitEventHandler _PowerPCBDocEvents_Event.SecurityLimit { add { add_SecurityLimit(value); } remove { remove_SecurityLimit(value); } }
 		event _PowerPCBDocEvents_SelectionChangeEventHandler _PowerPCBDocEvents_Event.SelectionChange { add { add_SelectionChange(value); } remove { remove_SelectionChange(value); } }
-		// Dispose() in Project.cs calls Finalize(): unadvise every sink and release the connection point.
-		public void Finalize()
-		{
-			if (m_ConnectionPoint == null) return;
-			foreach (PowerPCB._PowerPCBDocEvents_SinkHelper aSinkHelper in m_aEventSinkHelpers) m_ConnectionPoint.Unadvise(aSinkHelper.m_dwCookie);
-			System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
-			m_ConnectionPoint = null;
-		}
 	}
 
 	internal sealed partial class _PowerPCBViewEvents_EventProvider
 	{
 		event _PowerPCBViewEvents_ChangeEventHandler _PowerPCBViewEvents_Event.Change { add { add_Change(value); } remove { remove_Change(value); } }
-		// Dispose() in Project.cs calls Finalize(): unadvise every sink and release the connection point.
-		public void Finalize()
-		{
-			if (m_ConnectionPoint == null) return;
-			foreach (PowerPCB._PowerPCBViewEvents_SinkHelper aSinkHelper in m_aEventSinkHelpers) m_ConnectionPoint.Unadvise(aSinkHelper.m_dwCookie);
-			System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
-			m_ConnectionPoint = null;
-		}
 	}
 }

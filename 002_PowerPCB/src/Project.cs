@@ -291,7 +291,7 @@ namespace PowerPCB
 		}
 		public void Dispose()
 		{
-			Finalize();
+			GetType ().GetMethod ("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke (this, null);
 			System.GC.SuppressFinalize(this);
 		}
 	};
@@ -388,7 +388,7 @@ namespace PowerPCB
 		}
 		public void Dispose()
 		{
-			Finalize();
+			GetType ().GetMethod ("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke (this, null);
 			System.GC.SuppressFinalize(this);
 		}
 	};
@@ -680,7 +680,7 @@ namespace PowerPCB
 		}
 		public void Dispose()
 		{
-			Finalize();
+			GetType ().GetMethod ("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke (this, null);
 			System.GC.SuppressFinalize(this);
 		}
 	};
