@@ -88,7 +88,6 @@ namespace Stubs
         };
 
         private readonly List<RouterObject> all = new List<RouterObject>();
-        private readonly Dictionary<string, object> preferences = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
         private BlazeUnitType currentUnit = BlazeUnitType.blazeUnitMils;
 
         public RouterDesign(string path)
@@ -129,7 +128,7 @@ namespace Stubs
         object Document.this[string name]
         {
             get { throw new NotImplementedException(); }
-            set { RouterProgram.Log("Preference(" + name + ") = " + value); preferences[name] = value; }
+            set { RouterProgram.Log("Preference(" + name + ") = " + value); }
         }
 
         public objects GetObjects(BlazeObjectType type, string value, bool selected)
