@@ -32,11 +32,10 @@ Partial Public Class Router_Viewtoolbar
     End Sub
 
     ''' <summary>
-    ''' This handler is wired to select_L19_2, not to a select_L19 control, so renaming that control
-    ''' means updating this Handles clause. Otherwise it works like select_L18_Click, with "L19" for
-    ''' the layout editor and 19 for the router.
+    ''' Wired to both layer-19 buttons, select_L19 of the 1-18 row and select_L19_2 of the 19-36 row.
+    ''' Otherwise it works like select_L18_Click, with "L19" for the layout editor and 19 for the router.
     ''' </summary>
-    Private Sub select_L19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L19_2.Click
+    Private Sub select_L19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L19.Click, select_L19_2.Click
         Dim _txtFSO
         Dim _txtFile
         If Me.Layoutswitch.Checked = True Then

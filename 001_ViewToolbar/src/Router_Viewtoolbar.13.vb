@@ -81,13 +81,13 @@ Partial Public Class Router_Viewtoolbar
         End If
 
         If form2.All_Layers_Active.Checked Then
-            Enable_layers()
+            If Layoutswitch.Checked Then Enable_layers()
         Else
             ' Moving the 19-36 panel off to this point leaves layers 1-18 in view. toggle_1_18 is
             ' reset to match, so the range toggle next brings 19-36 back.
             Panel_19_36.Location = New Point(12, 560)
             toggle_1_18 = False
-            Enable_layers()
+            If Layoutswitch.Checked Then Enable_layers()
         End If
     End Sub
 

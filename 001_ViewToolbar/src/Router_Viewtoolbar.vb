@@ -150,7 +150,7 @@ Partial Public Class Router_Viewtoolbar
     ''' </summary>
     Private addnumber As Single = 1
     Private addlink As String
-    Dim Time_used As String
+    Dim Time_used As String = "0"
     Dim PanelShown As Single = 0
     Dim toggle_1_18 As Boolean = False
 

@@ -67,6 +67,15 @@ Public Class LayoutTests
     End Sub
 
     <Fact>
+    Public Sub AfterAnUnusedSessionTheSwitchStillAttaches()
+        Open().Close()
+        Assert.Equal("0", File.ReadAllLines(IniPath)(3))
+        Attached(Board)
+        Assert.True(f.Layoutswitch.Checked)
+        Assert.Equal("Mils", f.Units_toggle.Text)
+    End Sub
+
+    <Fact>
     Public Sub WithoutADesignTheSwitchFailsAndGoesBackOff()
         Environment.SetEnvironmentVariable("LAYOUT_DESIGN", Nothing)
         f = Open()
@@ -120,6 +129,12 @@ Public Class LayoutTests
                                 f.select_L36.PerformClick()
                             End Sub)
         Assert.Equal({"L7", "L18", "L19", "L36"}.Select(Function(l) "layout: ProcessParameter(45, """ & l & """)"), calls)
+    End Sub
+
+    <Fact>
+    Public Sub SelectButton19OfTheFirstRowMakesLayer19Active()
+        Attached(Board)
+        Assert.Equal({"layout: ProcessParameter(45, ""L19"")"}, Printed(Sub() f.select_L19.PerformClick()))
     End Sub
 
     <Fact>
@@ -221,6 +236,17 @@ Public Class LayoutTests
         Assert.Null(Field(f, "_layout_App"))
         Assert.True(f.PictureBox1.Visible)
         Assert.False(f.Toggle1_button.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AfterQuittingTheSwitchFailsUntilADesignIsBack()
+        Attached(Board)
+        File.Delete(designPath)
+        WaitFor(Function() Not f.Layoutswitch.Checked)
+        Assert.Equal({"Could Not connect to a running Pads Layout Application"}, Answering(Sub() f.Layoutswitch.Checked = True))
+        Assert.False(f.Layoutswitch.Checked)
+        File.WriteAllLines(designPath, Board)
+        Assert.Contains("layout: LayerName(30)", Printed(Sub() f.Layoutswitch.Checked = True))
     End Sub
 
     <Fact>

@@ -223,6 +223,20 @@ Public Class RouterTests
         Assert.Null(Field(f, "router_doc"))
         Assert.True(f.PictureBox1.Visible)
         Assert.False(f.Toggle1_button.Visible)
+        Assert.Equal({"Could Not connect to a running Pads Router Application"}, Answering(Sub() f.Routerswitch.Checked = True))
+    End Sub
+
+    <Fact>
+    Public Sub PrefAppliesTheLabelsAndActiveLayerToFront()
+        Attached()
+        Dim options = Form2Of(f)
+        Answering(Sub() f.Button1.PerformClick(),
+                  Sub(window)
+                      options.LABEL_CY.Text = "CU"
+                      options.Active2Front.Checked = False
+                  End Sub)
+        Assert.Equal("CU", f.Label2_CY.Text)
+        Assert.Equal(Display(Cell(4, 1)), Printed(Sub() f.Layer3.Checked = True))
     End Sub
 
 End Class
