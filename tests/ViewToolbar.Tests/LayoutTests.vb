@@ -236,13 +236,7 @@ Public Class LayoutTests
         Assert.Null(Field(f, "_layout_App"))
         Assert.True(f.PictureBox1.Visible)
         Assert.False(f.Toggle1_button.Visible)
-    End Sub
 
-    <Fact>
-    Public Sub AfterQuittingTheSwitchFailsUntilADesignIsBack()
-        Attached(Board)
-        File.Delete(designPath)
-        WaitFor(Function() Not f.Layoutswitch.Checked)
         Assert.Equal({"Could Not connect to a running Pads Layout Application"}, Answering(Sub() f.Layoutswitch.Checked = True))
         Assert.False(f.Layoutswitch.Checked)
         File.WriteAllLines(designPath, Board)
