@@ -83,10 +83,11 @@ Partial Public Class Router_Viewtoolbar
         If form2.All_Layers_Active.Checked Then
             If Layoutswitch.Checked Then Enable_layers()
         Else
-            ' Moving the 19-36 panel off to this point leaves layers 1-18 in view. toggle_1_18 is
-            ' reset to match, so the range toggle next brings 19-36 back.
+            ' Moving the 19-36 panel off to this point leaves layers 1-18 in view. toggle_1_18 and
+            ' the toggle's caption are reset to match, so the range toggle next brings 19-36 back.
             Panel_19_36.Location = New Point(12, 560)
             toggle_1_18 = False
+            Elect_layer_count_toggle.Text = "19-36"
             If Layoutswitch.Checked Then Enable_layers()
         End If
     End Sub

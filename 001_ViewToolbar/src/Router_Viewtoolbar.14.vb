@@ -142,7 +142,7 @@ Partial Public Class Router_Viewtoolbar
                 pady = VIA_Obj.positiony
                 f1 = padx + fanout_offset_1X
                 f2 = pady + fanout_offset_1Y
-                router_doc.Preference("interativemode") = False
+                layout_App.Preference("InteractiveMode") = False
 
                 ' The order matters: start point, command 290, end point, layer 12, then command
                 ' 292, the same numbers the recorded macro marks as CLI_ADD_ROUTE,
@@ -152,7 +152,7 @@ Partial Public Class Router_Viewtoolbar
                 CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(45, "s " & f1 & " " & f2)
                 CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(12, DRILL_END)
                 CType(layout_App, PowerPCB.IPowerPCBApp).ProcessCommand(292)
-
+                layout_App.Preference("InteractiveMode") = True
             End If
         Next
 

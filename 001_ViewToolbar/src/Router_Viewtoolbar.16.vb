@@ -79,13 +79,14 @@ Partial Public Class Router_Viewtoolbar
             objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
             objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
             objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
-            If CheckBox_Pads.Checked Then
-                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""1""")
+            If CheckBox_type.Checked Then
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Part Type"") = ""1""")
             Else
-                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""0""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Part Type"") = ""0""")
             End If
             objTextFile.writeline("DlgOptions.Ok.Click()")
             objTextFile.close()
+            router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
         Time_used = CStr(CDbl(Time_used) + 1)
     End Sub
@@ -113,13 +114,14 @@ Partial Public Class Router_Viewtoolbar
             objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
             objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
             objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
-            If CheckBox_Pads.Checked Then
-                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""1""")
+            If CheckBox_attributes.Checked Then
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Attributes"") = ""1""")
             Else
-                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""0""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Attributes"") = ""0""")
             End If
             objTextFile.writeline("DlgOptions.Ok.Click()")
             objTextFile.close()
+            router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
         Time_used = CStr(CDbl(Time_used) + 1)
     End Sub

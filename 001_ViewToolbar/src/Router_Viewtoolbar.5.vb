@@ -144,8 +144,10 @@ Partial Public Class Router_Viewtoolbar
 
             If layer_count >= count Then
                 layer19.Enabled = True
+                layer19_2.Enabled = True
             Else
                 layer19.Enabled = False
+                layer19_2.Enabled = False
             End If
             count = count + 1
 
@@ -330,9 +332,6 @@ Partial Public Class Router_Viewtoolbar
             'Connecting to a running Router Application, if available
             On Error GoTo 1
             router_App = CType(GetObject(, "blazerouter.Application"), BlazeRouter.Application)
-            ' Error trapping stops here. A later failure, such as reading ActiveDocument, raises
-            ' normally instead of showing the connection message.
-            On Error GoTo 0
 
             router_doc = router_App.ActiveDocument
 
@@ -404,6 +403,9 @@ Partial Public Class Router_Viewtoolbar
                 Units_toggle.Text = "mm"
             End If
 
+            ' Error trapping stops here, so a router with no design open, whose unit cannot be read,
+            ' also shows the connection message.
+            On Error GoTo 0
             ' Leaving here keeps the success path from falling into the failure display below.
             Exit Sub
 1:          PictureBox1.Visible = True

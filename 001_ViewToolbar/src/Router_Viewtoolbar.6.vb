@@ -37,7 +37,7 @@ Partial Public Class Router_Viewtoolbar
             Layer17.Checked = False
             Layer18.Checked = False
             layer19.Checked = False
-            layer19_2.Enabled = True
+            layer19_2.Checked = False
             layer20.Checked = False
             layer21.Checked = False
             layer22.Checked = False

@@ -62,7 +62,7 @@ Public Class LayoutTests
         Assert.False(f.CheckBox_Lines.Checked)
         Assert.Equal("Mils", f.Units_toggle.Text)
         Assert.True(f.layer4.Enabled)
-        Assert.False(f.Layer5.Enabled)
+        Assert.False(f.Layer5.Enabled OrElse f.layer19_2.Enabled)
         Assert.Equal("Layer_26", CType(Field(f, "layernames"), String())(26))
     End Sub
 
@@ -224,11 +224,11 @@ Public Class LayoutTests
     <Fact>
     Public Sub AnotherDesignReloadsTheLayersAndQuittingResetsTheToolbar()
         Attached(Board)
-        File.WriteAllLines(designPath, Board.Select(Function(l) l.Replace("LAYER 3 Y N", "LAYER 3 Y Y").Replace("LAYER 1 Y Y", "LAYER 1 Y N")))
+        File.WriteAllLines(designPath, Board.Select(Function(l) l.Replace("LAYER 3 Y N", "LAYER 3 Y Y").Replace("LAYER 1 Y Y", "LAYER 1 Y N").Replace("LAYER 19 N Y", "LAYER 19 N N")))
         File.SetLastWriteTimeUtc(designPath, DateTime.UtcNow.AddMinutes(1))
         WaitFor(Function() f.Layer3.Checked)
         Assert.True(f.Layer3.Checked)
-        Assert.False(f.Layer1.Checked)
+        Assert.False(f.Layer1.Checked OrElse f.layer19_2.Checked)
 
         File.Delete(designPath)
         WaitFor(Function() Not f.Layoutswitch.Checked)

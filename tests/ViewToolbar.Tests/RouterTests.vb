@@ -151,9 +151,9 @@ Public Class RouterTests
     Public Sub ItemBoxesSetTheirVisibleOnlyCellsAndConnections()
         Attached()
         Dim boxes = {f.CheckBox_Pads, f.CheckBox_Traces, f.CheckBox_Vias, f.CheckBox_Lines, f.CheckBox_Text, f.CheckBox_Copper,
-                     f.CheckBox_Errors, f.CheckBox_refdes, f.CheckBox_keepouts, f.CheckBox_top, f.CheckBox_bottom}
+                     f.CheckBox_Errors, f.CheckBox_refdes, f.CheckBox_type, f.CheckBox_attributes, f.CheckBox_keepouts, f.CheckBox_top, f.CheckBox_bottom}
         Dim calls = boxes.SelectMany(Function(box) Printed(Sub() box.Checked = True)).ToArray()
-        Dim items = {"Pad", "Trace", "Via", "Line", "Text", "Copper", "Errors", "Ref. Des.", "Keepout", "Top Outl.", "Bot. Outl."}
+        Dim items = {"Pad", "Trace", "Via", "Line", "Text", "Copper", "Errors", "Ref. Des.", "Part Type", "Attributes", "Keepout", "Top Outl.", "Bot. Outl."}
         Assert.Equal(items.SelectMany(Function(item) Display("DlgDisplayOptions.Colors.Cell(""Visible only"", """ & item & """) = ""1""")), calls)
         Assert.Equal(Display("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""0"""), Printed(Sub() f.CheckBox_Pads.Checked = False))
 
