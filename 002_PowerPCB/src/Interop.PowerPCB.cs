@@ -191,7 +191,7 @@ namespace PowerPCB
         public virtual extern AttributeType Add([MarshalAs(UnmanagedType.BStr), In()]string Name);
 
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [DispId(19501)]
+        [DispId(32501)]
         public virtual extern void Delete([MarshalAs(UnmanagedType.Struct), In()]object index);
 
         [MethodImpl(MethodImplOptions.InternalCall)]

@@ -91,7 +91,7 @@ namespace PowerPCB
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int n=m_aEventSinkHelpers.Count;
+				int n=m_aEventSinkHelpers==null ? 0 : m_aEventSinkHelpers.Count;
 				int i=0;
 				if (n>0)
 				{
@@ -146,7 +146,7 @@ namespace PowerPCB
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int n=m_aEventSinkHelpers.Count;
+				int n=m_aEventSinkHelpers==null ? 0 : m_aEventSinkHelpers.Count;
 				int i=0;
 				if (n>0)
 				{
@@ -201,7 +201,7 @@ namespace PowerPCB
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int n=m_aEventSinkHelpers.Count;
+				int n=m_aEventSinkHelpers==null ? 0 : m_aEventSinkHelpers.Count;
 				int i=0;
 				if (n>0)
 				{
@@ -256,7 +256,7 @@ namespace PowerPCB
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int n=m_aEventSinkHelpers.Count;
+				int n=m_aEventSinkHelpers==null ? 0 : m_aEventSinkHelpers.Count;
 				int i=0;
 				if (n>0)
 				{
@@ -353,7 +353,7 @@ namespace PowerPCB
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int n=m_aEventSinkHelpers.Count;
+				int n=m_aEventSinkHelpers==null ? 0 : m_aEventSinkHelpers.Count;
 				int i=0;
 				if (n>0)
 				{
@@ -480,7 +480,7 @@ namespace PowerPCB
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int n=m_aEventSinkHelpers.Count;
+				int n=m_aEventSinkHelpers==null ? 0 : m_aEventSinkHelpers.Count;
 				int i=0;
 				if (n>0)
 				{
@@ -535,7 +535,7 @@ namespace PowerPCB
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int n=m_aEventSinkHelpers.Count;
+				int n=m_aEventSinkHelpers==null ? 0 : m_aEventSinkHelpers.Count;
 				int i=0;
 				if (n>0)
 				{
@@ -590,7 +590,7 @@ namespace PowerPCB
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int n=m_aEventSinkHelpers.Count;
+				int n=m_aEventSinkHelpers==null ? 0 : m_aEventSinkHelpers.Count;
 				int i=0;
 				if (n>0)
 				{
@@ -645,7 +645,7 @@ namespace PowerPCB
 			System.Threading.Monitor.Enter(this);
 			try
 			{
-				int n=m_aEventSinkHelpers.Count;
+				int n=m_aEventSinkHelpers==null ? 0 : m_aEventSinkHelpers.Count;
 				int i=0;
 				if (n>0)
 				{

@@ -243,7 +243,7 @@ namespace BlazeRouter
                 Monitor.Enter((object) this);
                 try
                 {
-                    int count = this.m_aEventSinkHelpers.Count;
+                    int count = this.m_aEventSinkHelpers == null ? 0 : this.m_aEventSinkHelpers.Count;
                     int index = 0;
                     if (0 >= count)
                         return;
@@ -296,7 +296,7 @@ namespace BlazeRouter
                 Monitor.Enter((object) this);
                 try
                 {
-                    int count = this.m_aEventSinkHelpers.Count;
+                    int count = this.m_aEventSinkHelpers == null ? 0 : this.m_aEventSinkHelpers.Count;
                     int index = 0;
                     if (0 >= count)
                         return;
@@ -349,7 +349,7 @@ namespace BlazeRouter
                 Monitor.Enter((object) this);
                 try
                 {
-                    int count = this.m_aEventSinkHelpers.Count;
+                    int count = this.m_aEventSinkHelpers == null ? 0 : this.m_aEventSinkHelpers.Count;
                     int index = 0;
                     if (0 >= count)
                         return;
@@ -402,7 +402,7 @@ namespace BlazeRouter
                 Monitor.Enter((object) this);
                 try
                 {
-                    int count = this.m_aEventSinkHelpers.Count;
+                    int count = this.m_aEventSinkHelpers == null ? 0 : this.m_aEventSinkHelpers.Count;
                     int index = 0;
                     if (0 >= count)
                         return;

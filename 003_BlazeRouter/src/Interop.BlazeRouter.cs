@@ -91,7 +91,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterAppEvents_SinkHelper helper = (_BlazeRouterAppEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -130,7 +130,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterAppEvents_SinkHelper helper = (_BlazeRouterAppEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -169,7 +169,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterAppEvents_SinkHelper helper = (_BlazeRouterAppEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -208,7 +208,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterAppEvents_SinkHelper helper = (_BlazeRouterAppEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -336,7 +336,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterRouterEvents_SinkHelper helper = (_BlazeRouterRouterEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -375,7 +375,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterRouterEvents_SinkHelper helper = (_BlazeRouterRouterEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -414,7 +414,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterRouterEvents_SinkHelper helper = (_BlazeRouterRouterEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -453,7 +453,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterRouterEvents_SinkHelper helper = (_BlazeRouterRouterEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -492,7 +492,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterRouterEvents_SinkHelper helper = (_BlazeRouterRouterEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -600,7 +600,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterCheckerEvents_SinkHelper helper = (_BlazeRouterCheckerEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -639,7 +639,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterCheckerEvents_SinkHelper helper = (_BlazeRouterCheckerEvents_SinkHelper) m_aEventSinkHelpers [i];
@@ -678,7 +678,7 @@ namespace BlazeRouter
 		{
 			lock (this)
 			{
-				int nSinkCount = m_aEventSinkHelpers.Count;
+				int nSinkCount = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 				for (int i = 0; i < nSinkCount; i ++)
 				{
 					_BlazeRouterCheckerEvents_SinkHelper helper = (_BlazeRouterCheckerEvents_SinkHelper) m_aEventSinkHelpers [i];
