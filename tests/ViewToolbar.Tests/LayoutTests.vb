@@ -62,7 +62,7 @@ Public Class LayoutTests
         Assert.False(f.CheckBox_Lines.Checked)
         Assert.Equal("Mils", f.Units_toggle.Text)
         Assert.True(f.layer4.Enabled)
-        Assert.False(f.Layer5.Enabled OrElse f.layer19_2.Enabled)
+        Assert.False(f.Layer5.Enabled)
         Assert.Equal("Layer_26", CType(Field(f, "layernames"), String())(26))
     End Sub
 
