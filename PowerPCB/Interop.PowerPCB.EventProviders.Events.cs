@@ -1,6 +1,6 @@
 namespace PowerPCB
 {
-	// Joins the add_X/remove_X methods in Project.cs to the events of the *_Event interfaces.
+	// Joins the add_X/remove_X methods in Interop.PowerPCB.EventProviders.cs to the events of the *_Event interfaces.
 	internal sealed partial class _PowerPCBAppEvents_EventProvider
 	{
 		event _PowerPCBAppEvents_OpenDocumentEventHandler _PowerPCBAppEvents_Event.OpenDocument { add { add_OpenDocument(value); } remove { remove_OpenDocument(value); } }

@@ -13,8 +13,6 @@ Imports System.Math
 
 Partial Public Class Router_Viewtoolbar
     Inherits System.Windows.Forms.Form
-#Region " Windows Form Designer generated code "
-#End Region
 
     Private Sub Units_toggle_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Units_toggle.SelectedIndexChanged
         ' Layoutswitch picks the target. When checked, layout_doc and layout_App are used

@@ -3,10 +3,6 @@ Imports System.Runtime.InteropServices
 Partial Public Class Router_Viewtoolbar
     Inherits System.Windows.Forms.Form
 
-#Region "Variables"
-
-#End Region
-
 #Region "Visibility of Layout or Router Elements"
 
 #Region "Form Object Events"

@@ -15,8 +15,6 @@ Imports Microsoft.VisualBasic.FileIO.FileSystem
 Partial Public Class Router_Viewtoolbar
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-#End Region
 
 
     Private Sub Verify_design_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Verify_design.Click

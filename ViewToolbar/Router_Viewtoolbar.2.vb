@@ -1,9 +1,0 @@
-Option Strict Off
-Option Explicit On
-
-Partial Public Class Router_Viewtoolbar
-	Inherits System.Windows.Forms.Form
-#Region " Windows Form Designer generated code "
-#End Region
-
-End Class
