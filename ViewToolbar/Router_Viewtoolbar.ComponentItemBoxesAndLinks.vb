@@ -24,7 +24,6 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = True
             End If
         Else
-            Dim strFile = Application.StartupPath & "\viewtoolbar.MCR"
             Dim objFSO
             Dim objTextFile
             objFSO = CreateObject("scripting.filesystemobject")
@@ -70,7 +69,6 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = True
             End If
         Else
-            Dim strFile = Application.StartupPath & "\viewtoolbar.MCR"
             Dim objFSO
             Dim objTextFile
             objFSO = CreateObject("scripting.filesystemobject")
@@ -105,7 +103,6 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = True
             End If
         Else
-            Dim strFile = Application.StartupPath & "\viewtoolbar.MCR"
             Dim objFSO
             Dim objTextFile
             objFSO = CreateObject("scripting.filesystemobject")
@@ -140,7 +137,6 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = True
             End If
         Else
-            Dim strFile = Application.StartupPath & "\viewtoolbar.MCR"
             Dim objFSO
             Dim objTextFile
             objFSO = CreateObject("scripting.filesystemobject")
@@ -178,7 +174,6 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = True
             End If
         Else
-            Dim strFile = Application.StartupPath & "\viewtoolbar.MCR"
             Dim objFSO
             Dim objTextFile
             objFSO = CreateObject("scripting.filesystemobject")
@@ -212,7 +207,6 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = True
             End If
         Else
-            Dim strFile = Application.StartupPath & "\viewtoolbar.MCR"
             Dim objFSO
             Dim objTextFile
             objFSO = CreateObject("scripting.filesystemobject")
@@ -239,7 +233,7 @@ Partial Public Class Router_Viewtoolbar
         WebLink()
     End Sub
 
-    Private Sub picturebox3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles picturebox3.LinkClicked
+    Private Sub Mail_link_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Mail_link.LinkClicked
         datalink = "mailto:info@vendor.example"
         WebLink()
     End Sub

@@ -344,8 +344,8 @@ Partial Public Class Router_Viewtoolbar
             Toggle1_button.Visible = True
             Toggle2_button.Visible = True
             PictureBox1.Visible = False
-            picturebox2.Visible = False
-            picturebox3.Visible = False
+            Title_label.Visible = False
+            Mail_link.Visible = False
 
 
             ' No layer count is read from the router, so every checkbox, including layer19_2, is
@@ -409,8 +409,8 @@ Partial Public Class Router_Viewtoolbar
             ' Leaving here keeps the success path from falling into the failure display below.
             Exit Sub
 1:          PictureBox1.Visible = True
-            picturebox2.Visible = True
-            picturebox3.Visible = True
+            Title_label.Visible = True
+            Mail_link.Visible = True
 
             Toggle1_button.Visible = False
             Toggle2_button.Visible = False
@@ -437,19 +437,19 @@ Partial Public Class Router_Viewtoolbar
         Toggle1_button.Visible = False
         Toggle2_button.Visible = False
         PictureBox1.Visible = True
-        picturebox2.Visible = True
-        picturebox3.Visible = True
-        picturebox2.Text = "Loading Please Wait"
+        Title_label.Visible = True
+        Mail_link.Visible = True
+        Title_label.Text = "Loading Please Wait"
         GetVisibleLayers()
         Enable_layers()
 
         Toggle1_button.Visible = True
         Toggle2_button.Visible = True
         PictureBox1.Visible = False
-        picturebox2.Visible = False
-        picturebox3.Visible = False
+        Title_label.Visible = False
+        Mail_link.Visible = False
         ' Puts the title back after the loading message replaced it.
-        picturebox2.Text = Titlename
+        Title_label.Text = Titlename
     End Sub
     Private numDocLayers As Object
     ''' <summary>
@@ -467,8 +467,8 @@ Partial Public Class Router_Viewtoolbar
         Toggle1_button.Visible = False
         Toggle2_button.Visible = False
         PictureBox1.Visible = True
-        picturebox2.Visible = True
-        picturebox3.Visible = True
+        Title_label.Visible = True
+        Mail_link.Visible = True
         ' Unchecking Layoutswitch raises its CheckedChanged event before the references below are
         ' cleared.
         Layoutswitch.Checked = False
@@ -490,8 +490,8 @@ Partial Public Class Router_Viewtoolbar
         Toggle1_button.Visible = False
         Toggle2_button.Visible = False
         PictureBox1.Visible = True
-        picturebox2.Visible = True
-        picturebox3.Visible = True
+        Title_label.Visible = True
+        Mail_link.Visible = True
         ' Unchecking raises Routerswitch_CheckedChanged, whose Else branch clears router_App and
         ' router_doc. The two lines below then clear them again.
         Routerswitch.Checked = False

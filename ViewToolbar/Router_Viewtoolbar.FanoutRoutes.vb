@@ -8,8 +8,8 @@ Partial Public Class Router_Viewtoolbar
     Private Sub fanout_autolayout()
         Dim objs
         Dim VIA_Obj
-        Dim VIA_OBJ2
-        Dim FSO
+        Dim objTextFile
+        Dim objFSO
         Dim PADX
         Dim PADY
         Dim f1
@@ -24,61 +24,61 @@ Partial Public Class Router_Viewtoolbar
                 PADY = VIA_Obj.positiony
                 f1 = PADX + fanout_offset_1X
                 f2 = PADY + fanout_offset_1Y
-                FSO = CreateObject("scripting.filesystemobject")
+                objFSO = CreateObject("scripting.filesystemobject")
                 ' The file is overwritten for every line object, then closed before RunMacro, so
                 ' each run sees only the current object's route.
-                VIA_OBJ2 = FSO.createtextfile("C:\fanout.mcr", True)
-                VIA_OBJ2.writeline("MACRO Macro1")
-                VIA_OBJ2.writeline("VERSION 2.0")
-                VIA_OBJ2.writeline("KEY")
-                VIA_OBJ2.writeline("DATE 10/20/2004, 22:31")
-                VIA_OBJ2.writeline("DESCRIPTION ")
-                VIA_OBJ2.writeline("BEGIN")
+                objTextFile = objFSO.createtextfile("C:\fanout.mcr", True)
+                objTextFile.writeline("MACRO Macro1")
+                objTextFile.writeline("VERSION 2.0")
+                objTextFile.writeline("KEY")
+                objTextFile.writeline("DATE 10/20/2004, 22:31")
+                objTextFile.writeline("DESCRIPTION ")
+                objTextFile.writeline("BEGIN")
 
-                VIA_OBJ2.writeline("MODE MOUSEMOVE COMPRESS")
-                VIA_OBJ2.writeline("MODE PROMPT RECORD")
-                VIA_OBJ2.writeline("MODE COORDINATE ABSOLUTE")
-                VIA_OBJ2.writeline("SETTING DRC TRUEOFF")
-                VIA_OBJ2.writeline("SETTING UNIT MILLIMETER")
-                VIA_OBJ2.writeline("SETTING PICKRADIUS 1")
-                VIA_OBJ2.writeline("PARAMETER INTEGER 3701 1 # UndoRedoAvailableParameterID")
+                objTextFile.writeline("MODE MOUSEMOVE COMPRESS")
+                objTextFile.writeline("MODE PROMPT RECORD")
+                objTextFile.writeline("MODE COORDINATE ABSOLUTE")
+                objTextFile.writeline("SETTING DRC TRUEOFF")
+                objTextFile.writeline("SETTING UNIT MILLIMETER")
+                objTextFile.writeline("SETTING PICKRADIUS 1")
+                objTextFile.writeline("PARAMETER INTEGER 3701 1 # UndoRedoAvailableParameterID")
                 ' The pointer events at the object's position set the route start before COMMAND
                 ' 290 (CLI_ADD_ROUTE) begins the route.
-                VIA_OBJ2.writeline("POINTER MouseMove " & PADX & " " & PADY)
-                VIA_OBJ2.writeline("POINTER Button1Down " & PADX & " " & PADY)
-                VIA_OBJ2.writeline("POINTER Button1Select " & PADX & " " & PADY)
-                VIA_OBJ2.writeline("POINTER Button1DoubleClick " & PADX & " " & PADY)
+                objTextFile.writeline("POINTER MouseMove " & PADX & " " & PADY)
+                objTextFile.writeline("POINTER Button1Down " & PADX & " " & PADY)
+                objTextFile.writeline("POINTER Button1Select " & PADX & " " & PADY)
+                objTextFile.writeline("POINTER Button1DoubleClick " & PADX & " " & PADY)
 
-                VIA_OBJ2.writeline("COMMAND 290 # CLI_ADD_ROUTE")
-                VIA_OBJ2.writeline("PARAMETER INTEGER 40 30 # QueryDlgParameterID")
-                VIA_OBJ2.writeline("MODE MOUSEMOVE NOCOMPRESS")
-                VIA_OBJ2.writeline("PARAMETER INTEGER 3701 0 # UndoRedoAvailableParameterID")
-                VIA_OBJ2.writeline("PARAMETER STRING 45 "" l" & DRILL_END & """ # UserModelessCmdParameterID")
+                objTextFile.writeline("COMMAND 290 # CLI_ADD_ROUTE")
+                objTextFile.writeline("PARAMETER INTEGER 40 30 # QueryDlgParameterID")
+                objTextFile.writeline("MODE MOUSEMOVE NOCOMPRESS")
+                objTextFile.writeline("PARAMETER INTEGER 3701 0 # UndoRedoAvailableParameterID")
+                objTextFile.writeline("PARAMETER STRING 45 "" l" & DRILL_END & """ # UserModelessCmdParameterID")
                 ' The end point is the start shifted by the offsets, e.g. start (10, 5) with
                 ' offsets (1.5, -2) ends at (11.5, 3), in absolute millimetres as set above.
-                VIA_OBJ2.writeline("POINTER MouseMove " & f1 & " " & f2)
+                objTextFile.writeline("POINTER MouseMove " & f1 & " " & f2)
 
-                VIA_OBJ2.writeline("POINTER Button1Down " & f1 & " " & f2)
-                VIA_OBJ2.writeline("POINTER Button1Select " & f1 & " " & f2)
+                objTextFile.writeline("POINTER Button1Down " & f1 & " " & f2)
+                objTextFile.writeline("POINTER Button1Select " & f1 & " " & f2)
                 ' DRILL_END is both the layer name after "l" above and the current layer here, so
                 ' it must be a layer number.
-                VIA_OBJ2.writeline("PARAMETER INTEGER 12 " & DRILL_END & " # CurrentLayerParameterID")
-                VIA_OBJ2.writeline("COMMAND 292 # CLI_END")
-                VIA_OBJ2.writeline("END")
-                VIA_OBJ2.close
+                objTextFile.writeline("PARAMETER INTEGER 12 " & DRILL_END & " # CurrentLayerParameterID")
+                objTextFile.writeline("COMMAND 292 # CLI_END")
+                objTextFile.writeline("END")
+                objTextFile.close
                 CType(layout_App, PowerPCB.IPowerPCBApp).RunMacro("C:\fanout.mcr", "Macro1")
 
-                FSO = CreateObject("scripting.filesystemobject")
+                objFSO = CreateObject("scripting.filesystemobject")
                 ' Run after each fanout macro, this macro has nothing between BEGIN and END.
-                VIA_OBJ2 = FSO.createtextfile("C:\dummy.mcr", True)
-                VIA_OBJ2.writeline("MACRO Macro1")
-                VIA_OBJ2.writeline("VERSION 2.0")
-                VIA_OBJ2.writeline("KEY")
-                VIA_OBJ2.writeline("DATE 10/20/2004, 22:31")
-                VIA_OBJ2.writeline("DESCRIPTION ")
-                VIA_OBJ2.writeline("BEGIN")
-                VIA_OBJ2.writeline("END")
-                VIA_OBJ2.close
+                objTextFile = objFSO.createtextfile("C:\dummy.mcr", True)
+                objTextFile.writeline("MACRO Macro1")
+                objTextFile.writeline("VERSION 2.0")
+                objTextFile.writeline("KEY")
+                objTextFile.writeline("DATE 10/20/2004, 22:31")
+                objTextFile.writeline("DESCRIPTION ")
+                objTextFile.writeline("BEGIN")
+                objTextFile.writeline("END")
+                objTextFile.close
                 CType(layout_App, PowerPCB.IPowerPCBApp).RunMacro("C:\dummy.mcr", "Macro1")
 
 
@@ -92,8 +92,8 @@ Partial Public Class Router_Viewtoolbar
     Private Sub fanout_autorouter()
         Dim objs
         Dim VIA_Obj
-        Dim VIA_OBJ2
-        Dim FSO
+        Dim objTextFile
+        Dim objFSO
         Dim padx
         Dim pady
         Dim f1
@@ -107,17 +107,17 @@ Partial Public Class Router_Viewtoolbar
                 pady = VIA_Obj.positiony
                 f1 = padx + fanout_offset_1X
                 f2 = pady + fanout_offset_1Y
-                FSO = CreateObject("scripting.filesystemobject")
-                VIA_OBJ2 = FSO.createtextfile("C:\fanout.mcr", True)
+                objFSO = CreateObject("scripting.filesystemobject")
+                objTextFile = objFSO.createtextfile("C:\fanout.mcr", True)
                 ' Each coordinate carries an "mm" suffix because this macro sets no unit.
-                VIA_OBJ2.writeline("Application.ExecuteCommand(""Select"", " & padx & "mm, " & pady & "mm)")
-                VIA_OBJ2.writeline("Application.ExecuteCommand(""Pan To Center"", " & padx & "mm, " & pady & "mm)")
-                VIA_OBJ2.writeline("Application.ExecuteCommand(""Interactive Route"",  " & padx & "mm, " & pady & "mm)")
-                VIA_OBJ2.writeline("MainView.MouseMove( " & f1 & "mm, " & f2 & "mm)")
-                VIA_OBJ2.writeline(" Application.ExecuteCommand(""Add Corner While Routing"")")
-                VIA_OBJ2.writeline("Application.ExecuteCommand(""Set Layer"", " & DRILL_END & ")")
-                VIA_OBJ2.writeline(" Application.ExecuteCommand(""End Routing"")")
-                VIA_OBJ2.close
+                objTextFile.writeline("Application.ExecuteCommand(""Select"", " & padx & "mm, " & pady & "mm)")
+                objTextFile.writeline("Application.ExecuteCommand(""Pan To Center"", " & padx & "mm, " & pady & "mm)")
+                objTextFile.writeline("Application.ExecuteCommand(""Interactive Route"",  " & padx & "mm, " & pady & "mm)")
+                objTextFile.writeline("MainView.MouseMove( " & f1 & "mm, " & f2 & "mm)")
+                objTextFile.writeline(" Application.ExecuteCommand(""Add Corner While Routing"")")
+                objTextFile.writeline("Application.ExecuteCommand(""Set Layer"", " & DRILL_END & ")")
+                objTextFile.writeline(" Application.ExecuteCommand(""End Routing"")")
+                objTextFile.close
                 CType(router_App, BlazeRouter.IBlazeRouterApplication).RunMacro("C:\fanout.mcr", "Macro1")
             End If
             On Error Resume Next
@@ -161,8 +161,8 @@ Partial Public Class Router_Viewtoolbar
     Private Sub CheckBox_Pads_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox_Pads.CheckedChanged
         ' Layoutswitch picks the tool: the layout tool takes direct commands and the router tool
         ' takes a generated macro.
-        Dim VIA_OBJ2
-        Dim FSO
+        Dim objTextFile
+        Dim objFSO
         If Layoutswitch.Checked = True Then
             ' While this flag is set the layout tool gets no commands, though Time_used still
             ' counts the change.
@@ -179,21 +179,21 @@ Partial Public Class Router_Viewtoolbar
                 CType(layout_App, PowerPCB.IPowerPCBApp).set_Preference("InteractiveMode", True)
             End If
         Else
-            FSO = CreateObject("scripting.filesystemobject")
+            objFSO = CreateObject("scripting.filesystemobject")
             ' The file sits beside the executable and is rewritten on every toggle.
-            VIA_OBJ2 = FSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+            objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
 
-            VIA_OBJ2.writeline("Application.OpenOptionsDialog()")
-            VIA_OBJ2.writeline("DlgRoutingOptions.OnAmplitudeChange()")
-            VIA_OBJ2.writeline("DlgRoutingOptions.OnGapChange()")
-            VIA_OBJ2.writeline("DlgOptions.ActiveTab = ""Display""")
+            objTextFile.writeline("Application.OpenOptionsDialog()")
+            objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+            objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
+            objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
             If CheckBox_Pads.Checked = True Then
-                VIA_OBJ2.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""1""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""1""")
             Else
-                VIA_OBJ2.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""0""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""Visible only"", ""Pad"") = ""0""")
             End If
-            VIA_OBJ2.writeline("DlgOptions.Ok.Click()")
-            VIA_OBJ2.close
+            objTextFile.writeline("DlgOptions.Ok.Click()")
+            objTextFile.close
             CType(router_App, BlazeRouter.IBlazeRouterApplication).RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
         ' Time_used is kept as text, so it must parse as a number for this increment to work.

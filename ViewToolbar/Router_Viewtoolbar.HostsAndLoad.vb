@@ -42,7 +42,7 @@ Partial Public Class Router_Viewtoolbar
             Layer_def.Enabled = True
             Pour_manager.Enabled = True
             Net_select.Enabled = True
-            picturebox2.Text = "Loading Please Wait"
+            Title_label.Text = "Loading Please Wait"
             ' Repaint now so the "Loading Please Wait" text shows before the layer queries below
             ' block the UI thread.
             Me.Refresh()
@@ -51,9 +51,9 @@ Partial Public Class Router_Viewtoolbar
             Toggle1_button.Visible = True
             Toggle2_button.Visible = True
             PictureBox1.Visible = False
-            picturebox2.Text = Titlename
-            picturebox2.Visible = False
-            picturebox3.Visible = False
+            Title_label.Text = Titlename
+            Title_label.Visible = False
+            Mail_link.Visible = False
         Else
             'Empty the Layout Application and Document objects
             layout_App = Nothing
@@ -68,8 +68,8 @@ ER1:
         Layoutswitch.Checked = False
         MsgBox("Could Not connect to a running Pads Layout Application")
         PictureBox1.Visible = True
-        picturebox2.Visible = True
-        picturebox3.Visible = True
+        Title_label.Visible = True
+        Mail_link.Visible = True
         Toggle1_button.Visible = False
         Toggle2_button.Visible = False
     End Sub
@@ -81,7 +81,6 @@ ER1:
 
         ini_filepath = System.Windows.Forms.Application.StartupPath & "\Viewtoolbar.ini"
 
-        test = Me.Location.X.ToString
 
 
         If File.Exists(Me.ini_filepath) Then

@@ -86,8 +86,8 @@ Partial Public Class Router_Viewtoolbar
 		Me.Button3 = New System.Windows.Forms.Button
 		Me.Net_select = New System.Windows.Forms.Button
 		Me.PictureBox1 = New System.Windows.Forms.PictureBox
-		Me.picturebox2 = New System.Windows.Forms.Label
-		Me.picturebox3 = New System.Windows.Forms.LinkLabel
+		Me.Title_label = New System.Windows.Forms.Label
+		Me.Mail_link = New System.Windows.Forms.LinkLabel
 		Me.Panel3 = New System.Windows.Forms.Panel
 		Me.CheckBox5 = New System.Windows.Forms.CheckBox
 		Me.CheckBox_bottom = New System.Windows.Forms.CheckBox
@@ -1127,27 +1127,27 @@ Partial Public Class Router_Viewtoolbar
 		Me.PictureBox1.TabIndex = 80
 		Me.PictureBox1.TabStop = False
 		'
-		'picturebox2
+		'Title_label
 		'
-		Me.picturebox2.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.picturebox2.ForeColor = System.Drawing.Color.MidnightBlue
-		Me.picturebox2.Location = New System.Drawing.Point(240, 0)
-		Me.picturebox2.Name = "picturebox2"
-		Me.picturebox2.Size = New System.Drawing.Size(272, 40)
-		Me.picturebox2.TabIndex = 109
-		Me.picturebox2.Text = "ZENVEREX Toolbar V1.3"
-		Me.picturebox2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+		Me.Title_label.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Title_label.ForeColor = System.Drawing.Color.MidnightBlue
+		Me.Title_label.Location = New System.Drawing.Point(240, 0)
+		Me.Title_label.Name = "Title_label"
+		Me.Title_label.Size = New System.Drawing.Size(272, 40)
+		Me.Title_label.TabIndex = 109
+		Me.Title_label.Text = "ZENVEREX Toolbar V1.3"
+		Me.Title_label.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		'
-		'picturebox3
+		'Mail_link
 		'
-		Me.picturebox3.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.picturebox3.Location = New System.Drawing.Point(240, 40)
-		Me.picturebox3.Name = "picturebox3"
-		Me.picturebox3.Size = New System.Drawing.Size(128, 24)
-		Me.picturebox3.TabIndex = 110
-		Me.picturebox3.TabStop = True
-		Me.picturebox3.Text = "info@toolbar.example"
-		Me.picturebox3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+		Me.Mail_link.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.Mail_link.Location = New System.Drawing.Point(240, 40)
+		Me.Mail_link.Name = "Mail_link"
+		Me.Mail_link.Size = New System.Drawing.Size(128, 24)
+		Me.Mail_link.TabIndex = 110
+		Me.Mail_link.TabStop = True
+		Me.Mail_link.Text = "info@toolbar.example"
+		Me.Mail_link.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		'
 		'Panel3
 		'
@@ -2176,7 +2176,7 @@ Partial Public Class Router_Viewtoolbar
 		Me.AutoScaleBaseSize = New System.Drawing.Size(6, 13)
 		Me.BackColor = System.Drawing.Color.FromArgb(CType(192, Byte), CType(192, Byte), CType(255, Byte))
 		Me.ClientSize = New System.Drawing.Size(512, 58)
-		Me.Controls.Add(Me.picturebox2)
+		Me.Controls.Add(Me.Title_label)
 		Me.Controls.Add(Me.add8)
 		Me.Controls.Add(Me.Add4)
 		Me.Controls.Add(Me.Add7)
@@ -2185,7 +2185,7 @@ Partial Public Class Router_Viewtoolbar
 		Me.Controls.Add(Me.Add2)
 		Me.Controls.Add(Me.Add5)
 		Me.Controls.Add(Me.Add1)
-		Me.Controls.Add(Me.picturebox3)
+		Me.Controls.Add(Me.Mail_link)
 		Me.Controls.Add(Me.PictureBox1)
 		Me.Controls.Add(Me.Toggle2_button)
 		Me.Controls.Add(Me.Toggle1_button)

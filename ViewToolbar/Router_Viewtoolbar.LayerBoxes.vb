@@ -15,9 +15,8 @@ Partial Public Class Router_Viewtoolbar
 	Private Sub deactivate_layer()
 
 		Dim length As Single
-		Dim fso As Object
-		Dim a As Object
-		Dim strfile As String
+		Dim objFSO As Object
+		Dim objTextFile As Object
 		
 		If Layoutswitch.Checked = True Then
 			' Bulk routines set this flag while they work, and the layout command is skipped while
@@ -42,19 +41,18 @@ Partial Public Class Router_Viewtoolbar
 		
 		If Routerswitch.Checked = True Then
 			
-			strfile = Application.StartupPath & "\viewtoolbar.MCR"
-			fso = CreateObject("scripting.filesystemobject")
+			objFSO = CreateObject("scripting.filesystemobject")
 			' The True argument overwrites the file. All three routines share this one macro file,
 			' so each run replaces the previous macro.
-			a = fso.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-			a.writeline("Application.OpenOptionsDialog()")
-			a.writeline("DlgRoutingOptions.OnAmplitudeChange()")
-			a.writeline("DlgRoutingOptions.OnGapChange()")
-			a.writeline("DlgOptions.ActiveTab = ""Display""")
+			objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+			objTextFile.writeline("Application.OpenOptionsDialog()")
+			objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+			objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
+			objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
 			' Router columns are one higher than layer numbers. Layer 3 writes Cell(4,"").
-			a.writeline("DlgDisplayOptions.Colors.Cell(" & CStr(layer_clicked + 1) & ","""") = ""0""")
-			a.writeline("DlgOptions.Ok.Click()")
-			a.close()
+			objTextFile.writeline("DlgDisplayOptions.Colors.Cell(" & CStr(layer_clicked + 1) & ","""") = ""0""")
+			objTextFile.writeline("DlgOptions.Ok.Click()")
+			objTextFile.close()
 			' The file is closed before RunMacro, so the router reads the complete macro.
 			router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
 		End If
@@ -493,10 +491,9 @@ Partial Public Class Router_Viewtoolbar
 	''' </summary>
 	Private Sub Allbutton_Click(sender As Object, e As EventArgs) Handles Allbutton.Click
 		Dim length As Single
-		Dim fso As Object
-		Dim a As Object
-		Dim strfile As String
-		Dim blank As Object
+		Dim objFSO As Object
+		Dim objTextFile As Object
+		Dim layer_number As Object
 		
 		disable_button_change = True
 		NOswitch.Checked = True
@@ -506,12 +503,12 @@ Partial Public Class Router_Viewtoolbar
 			layout_App.ProcessCommand(131)
 			' This uses layer_count as it was before the router branch below can change it.
 			' layernames is indexed from 1.
-			For blank = 1 To layer_count
-				length = Len(layernames(blank))
-				layout_App.ProcessParameter(3407, layernames(blank) & Space(31 - length) & "360" & Space(1) & "1")
+			For layer_number = 1 To layer_count
+				length = Len(layernames(layer_number))
+				layout_App.ProcessParameter(3407, layernames(layer_number) & Space(31 - length) & "360" & Space(1) & "1")
 				' Time_used counts once per layer sent.
 				Time_used = CStr(CDbl(Time_used) + 1)
-			Next blank
+			Next layer_number
 			' Sent once after all layers, before interactive mode is restored.
 			layout_App.ProcessParameter(3401, "")
 			layout_App.Preference("InteractiveMode") = True
@@ -519,22 +516,21 @@ Partial Public Class Router_Viewtoolbar
 
 		If Routerswitch.Checked = True Then
 			
-			strfile = Application.StartupPath & "\viewtoolbar.MCR"
-			fso = CreateObject("scripting.filesystemobject")
-			a = fso.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-			a.writeline("Application.OpenOptionsDialog()")
-			a.writeline("DlgRoutingOptions.OnAmplitudeChange()")
-			a.writeline("DlgRoutingOptions.OnGapChange()")
-			a.writeline("DlgOptions.ActiveTab = ""Display""")
+			objFSO = CreateObject("scripting.filesystemobject")
+			objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+			objTextFile.writeline("Application.OpenOptionsDialog()")
+			objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+			objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
+			objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
 			
 			' The router part always covers 18 layers, which are columns 2 to 19, whatever
 			' layer_count holds.
-			For blank = 1 To 18
-				a.writeline("DlgDisplayOptions.Colors.Cell(" & blank + 1 & ","""") = ""1""")
+			For layer_number = 1 To 18
+				objTextFile.writeline("DlgDisplayOptions.Colors.Cell(" & layer_number + 1 & ","""") = ""1""")
 				Time_used = CStr(CDbl(Time_used) + 1)
-			Next blank
-			a.writeline("DlgOptions.Ok.Click()")
-			a.close()
+			Next layer_number
+			objTextFile.writeline("DlgOptions.Ok.Click()")
+			objTextFile.close()
 			router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
 			' After a router update, the checkbox pass below covers only Layer1 to Layer18.
 			layer_count = 18
@@ -542,83 +538,83 @@ Partial Public Class Router_Viewtoolbar
 		
 		' A checkbox is set only while its number is within layer_count. With layer_count 18,
 		' layer19 and above keep their current state.
-		blank = 1
-		If (blank <= layer_count) Then Layer1.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer2.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer3.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer4.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer5.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer6.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer7.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer8.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer9.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer10.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer11.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer12.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer13.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer14.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer15.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer16.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer17.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer18.Checked = True
-		blank = blank + 1
+		layer_number = 1
+		If (layer_number <= layer_count) Then Layer1.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer2.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer3.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer4.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer5.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer6.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer7.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer8.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer9.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer10.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer11.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer12.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer13.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer14.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer15.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer16.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer17.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer18.Checked = True
+		layer_number = layer_number + 1
 		' Both layer-19 checkboxes move together.
-		If (blank <= layer_count) Then
+		If (layer_number <= layer_count) Then
 			layer19.Checked = True
 			layer19_2.Checked = True
 		End If
-		blank = blank + 1
-		If (blank <= layer_count) Then layer20.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer21.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer22.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer23.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer24.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer25.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer26.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer27.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer28.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer29.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer30.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer31.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer32.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer33.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer34.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer35.Checked = True
-		blank = blank + 1
-		If (blank <= layer_count) Then layer36.Checked = True
-		blank = blank + 1
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer20.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer21.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer22.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer23.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer24.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer25.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer26.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer27.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer28.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer29.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer30.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer31.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer32.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer33.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer34.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer35.Checked = True
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer36.Checked = True
+		layer_number = layer_number + 1
 		' This is cleared only after the last assignment, because CheckedChanged is raised during
 		' each assignment and the handlers must still see the flag.
 		disable_button_change = false
@@ -644,10 +640,9 @@ Partial Public Class Router_Viewtoolbar
 	''' </summary>
 	Private Sub all_off()
 		Dim length As Single
-		Dim fso As Object
-		Dim a As Object
-		Dim strfile As String
-		Dim blank As Object
+		Dim objFSO As Object
+		Dim objTextFile As Object
+		Dim layer_number As Object
 		
 		disable_button_change = true
 		
@@ -655,28 +650,27 @@ Partial Public Class Router_Viewtoolbar
 			layout_App.Preference("InteractiveMode") = False
 			layout_App.ProcessCommand(131)
 			' Runs over layer_count as it stands before the router branch resets it to 18.
-			For blank = 1 To layer_count
-				length = Len(layernames(blank))
-				layout_App.ProcessParameter(3407, layernames(blank) & Space(31 - length) & "360" & Space(1) & "0")
-			Next blank
+			For layer_number = 1 To layer_count
+				length = Len(layernames(layer_number))
+				layout_App.ProcessParameter(3407, layernames(layer_number) & Space(31 - length) & "360" & Space(1) & "0")
+			Next layer_number
 		End If
 
 		If Routerswitch.Checked = True Then
 			
-			strfile = Application.StartupPath & "\viewtoolbar.MCR"
-			fso = CreateObject("scripting.filesystemobject")
-			a = fso.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-			a.writeline("Application.OpenOptionsDialog()")
-			a.writeline("DlgRoutingOptions.OnAmplitudeChange()")
-			a.writeline("DlgRoutingOptions.OnGapChange()")
-			a.writeline("DlgOptions.ActiveTab = ""Display""")
+			objFSO = CreateObject("scripting.filesystemobject")
+			objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+			objTextFile.writeline("Application.OpenOptionsDialog()")
+			objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+			objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
+			objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
 			
 			' Writes "0" to every column, mirroring the "1" in Allbutton_Click.
-			For blank = 1 To 18
-				a.writeline("DlgDisplayOptions.Colors.Cell(" & blank + 1 & ","""") = ""0""")
-			Next blank
-			a.writeline("DlgOptions.Ok.Click()")
-			a.close()
+			For layer_number = 1 To 18
+				objTextFile.writeline("DlgDisplayOptions.Colors.Cell(" & layer_number + 1 & ","""") = ""0""")
+			Next layer_number
+			objTextFile.writeline("DlgOptions.Ok.Click()")
+			objTextFile.close()
 			router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
 
 			' From here on, the checkbox pass and later bulk calls use 18 layers.
@@ -684,82 +678,82 @@ Partial Public Class Router_Viewtoolbar
 		End If
 		
 		' Same bounded pass as in Allbutton_Click, clearing instead of setting.
-		blank = 1
-		If (blank <= layer_count) Then Layer1.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer2.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer3.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer4.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer5.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer6.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer7.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer8.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer9.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer10.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer11.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer12.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer13.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer14.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer15.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer16.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer17.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then Layer18.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then
+		layer_number = 1
+		If (layer_number <= layer_count) Then Layer1.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer2.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer3.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer4.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer5.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer6.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer7.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer8.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer9.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer10.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer11.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer12.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer13.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer14.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer15.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer16.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer17.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then Layer18.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then
 			layer19.Checked = False
 			layer19_2.Checked = False
 		End If
-		blank = blank + 1
-		If (blank <= layer_count) Then layer20.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer21.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer22.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer23.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer24.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer25.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer26.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer27.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer28.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer29.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer30.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer31.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer32.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer33.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer34.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer35.Checked = False
-		blank = blank + 1
-		If (blank <= layer_count) Then layer36.Checked = False
-		blank = blank + 1
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer20.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer21.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer22.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer23.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer24.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer25.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer26.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer27.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer28.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer29.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer30.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer31.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer32.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer33.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer34.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer35.Checked = False
+		layer_number = layer_number + 1
+		If (layer_number <= layer_count) Then layer36.Checked = False
+		layer_number = layer_number + 1
 		' Cleared only after every checkbox has changed, so none of their handlers sent commands.
 		disable_button_change = False
 	End Sub

@@ -7,7 +7,7 @@ Partial Class Router_Viewtoolbar
     Friend WithEvents Design_Rules As System.Windows.Forms.Button
     Friend WithEvents Preferences As System.Windows.Forms.Button
     Friend WithEvents Layer_def As System.Windows.Forms.Button
-    Friend WithEvents picturebox2 As System.Windows.Forms.Label
+    Friend WithEvents Title_label As System.Windows.Forms.Label
     Friend WithEvents Add1 As System.Windows.Forms.PictureBox
     Friend WithEvents Add5 As System.Windows.Forms.PictureBox
     Friend WithEvents Add2 As System.Windows.Forms.PictureBox

@@ -59,7 +59,7 @@ Partial Public Class Router_Viewtoolbar
 
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub Router_Viewtoolbar_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         fsob = CreateObject("scripting.filesystemobject")
         ' Overwrites any existing ini file.

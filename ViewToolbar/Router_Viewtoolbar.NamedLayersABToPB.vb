@@ -11,9 +11,9 @@ Partial Public Class Router_Viewtoolbar
             If checkAB.Checked = True Then
                 ' Both branches send the same command and differ only in the last digit of the
                 ' parameter: 1 when checked, 0 when cleared.
-                Dim strlenn As Single
+                Dim layername_length As Single
                 'calculate length of string
-                strlenn = Len(layernames(form2.Layout_AB.Text))
+                layername_length = Len(layernames(form2.Layout_AB.Text))
                 'calculations to adjust for pad length to display correctly
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
@@ -21,20 +21,20 @@ Partial Public Class Router_Viewtoolbar
                 ' fixed column. For example, a 6-character name gets 25 spaces and "360" begins at
                 ' column 32. A name longer than 31 characters gives Space a negative count, which
                 ' raises an error.
-                layout_App.ProcessParameter(3407, layernames(form2.Layout_AB.Text) & Space(31 - strlenn) _
+                layout_App.ProcessParameter(3407, layernames(form2.Layout_AB.Text) & Space(31 - layername_length) _
                 & CStr(360) & Space(1) & CStr(1))
                 layout_App.ProcessParameter(3401, "")
                 ' Interactive mode is switched back on only after the last parameter, so the whole
                 ' command sequence runs with it off.
                 layout_App.Preference("InteractiveMode") = True
             Else
-                Dim strlenn As Single
+                Dim layername_length As Single
                 'calculate length of string
-                strlenn = Len(layernames(form2.Layout_AB.Text))
+                layername_length = Len(layernames(form2.Layout_AB.Text))
                 'calculations to adjust for pad length to display correctly
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
-                layout_App.ProcessParameter(3407, layernames(form2.Layout_AB.Text) & Space(31 - strlenn) _
+                layout_App.ProcessParameter(3407, layernames(form2.Layout_AB.Text) & Space(31 - layername_length) _
                 & CStr(360) & Space(1) & CStr(0))
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
@@ -43,26 +43,26 @@ Partial Public Class Router_Viewtoolbar
         ' This branch does not check disable_button_change, so it runs on every change while the
         ' router is selected.
         If Routerswitch.Checked = True Then
-            Dim obj, file As Object
-            obj = CreateObject("scripting.filesystemobject", "")
+            Dim objFSO, objTextFile As Object
+            objFSO = CreateObject("scripting.filesystemobject", "")
             ' Passing True overwrites the file in the startup folder on each change. All five
             ' handlers share this file, so it only ever holds the latest toggle.
-            file = obj.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-            file.writeline("Application.OpenOptionsDialog()")
-            file.writeline("DlgRoutingOptions.OnAmplitudeChange()")
-            file.writeline("DlgRoutingOptions.OnGapChange()")
-            file.writeline("DlgOptions.ActiveTab = ""Display""")
+            objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+            objTextFile.writeline("Application.OpenOptionsDialog()")
+            objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+            objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
+            objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
             If checkAB.Checked = True Then
                 ' The doubled quotes become literal quotes in the macro. For example, Router_AB
                 ' text Top writes DlgDisplayOptions.Colors.Cell("Top","") = "1".
-                file.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_AB.Text & """,""""" & ") = ""1""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_AB.Text & """,""""" & ") = ""1""")
             Else
-                file.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_AB.Text & """,""""" & ") = ""0""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_AB.Text & """,""""" & ") = ""0""")
             End If
             ' The macro ends by clicking OK in the options dialog it opened on its first line.
-            file.writeline("DlgOptions.Ok.Click()")
+            objTextFile.writeline("DlgOptions.Ok.Click()")
             ' The file is closed before RunMacro so the router reads the complete text.
-            file.close()
+            objTextFile.close()
             router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
     End Sub
@@ -73,45 +73,45 @@ Partial Public Class Router_Viewtoolbar
     Private Sub checkMT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkMT.CheckedChanged
         If Layoutswitch.Checked = True AndAlso disable_button_change = False Then
             If checkMT.Checked = True Then
-                Dim strlenn As Single
+                Dim layername_length As Single
                 'calculate length of string
-                strlenn = Len(layernames(form2.Layout_MT.Text))
+                layername_length = Len(layernames(form2.Layout_MT.Text))
                 'calculations to adjust for pad length to display correctly
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
                 ' The MT layer name must also be 31 characters or fewer for the padding to work.
-                layout_App.ProcessParameter(3407, layernames(form2.Layout_MT.Text) & Space(31 - strlenn) _
+                layout_App.ProcessParameter(3407, layernames(form2.Layout_MT.Text) & Space(31 - layername_length) _
                 & CStr(360) & Space(1) & CStr(1))
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             Else
-                Dim strlenn As Single
+                Dim layername_length As Single
                 'calculate length of string
-                strlenn = Len(layernames(form2.Layout_MT.Text))
+                layername_length = Len(layernames(form2.Layout_MT.Text))
                 'calculations to adjust for pad length to display correctly
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
-                layout_App.ProcessParameter(3407, layernames(form2.Layout_MT.Text) & Space(31 - strlenn) _
+                layout_App.ProcessParameter(3407, layernames(form2.Layout_MT.Text) & Space(31 - layername_length) _
                 & CStr(360) & Space(1) & CStr(0))
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             End If
         End If
         If Routerswitch.Checked = True Then
-            Dim obj, file As Object
-            obj = CreateObject("scripting.filesystemobject", "")
-            file = obj.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-            file.writeline("Application.OpenOptionsDialog()")
-            file.writeline("DlgRoutingOptions.OnAmplitudeChange()")
-            file.writeline("DlgRoutingOptions.OnGapChange()")
-            file.writeline("DlgOptions.ActiveTab = ""Display""")
+            Dim objFSO, objTextFile As Object
+            objFSO = CreateObject("scripting.filesystemobject", "")
+            objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+            objTextFile.writeline("Application.OpenOptionsDialog()")
+            objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+            objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
+            objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
             If checkMT.Checked = True Then
-                file.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_MT.Text & """,""""" & ") = ""1""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_MT.Text & """,""""" & ") = ""1""")
             Else
-                file.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_MT.Text & """,""""" & ") = ""0""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_MT.Text & """,""""" & ") = ""0""")
             End If
-            file.writeline("DlgOptions.Ok.Click()")
-            file.close()
+            objTextFile.writeline("DlgOptions.Ok.Click()")
+            objTextFile.close()
             router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
     End Sub
@@ -122,45 +122,45 @@ Partial Public Class Router_Viewtoolbar
     Private Sub checkMB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkMB.CheckedChanged
         If Layoutswitch.Checked = True AndAlso disable_button_change = False Then
             If checkMB.Checked = True Then
-                Dim strlenn As Single
+                Dim layername_length As Single
                 'calculate length of string
-                strlenn = Len(layernames(form2.Layout_MB.Text))
+                layername_length = Len(layernames(form2.Layout_MB.Text))
                 'calculations to adjust for pad length to display correctly
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
                 ' The MB layer name must also be 31 characters or fewer for the padding to work.
-                layout_App.ProcessParameter(3407, layernames(form2.Layout_MB.Text) & Space(31 - strlenn) _
+                layout_App.ProcessParameter(3407, layernames(form2.Layout_MB.Text) & Space(31 - layername_length) _
                 & CStr(360) & Space(1) & CStr(1))
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             Else
-                Dim strlenn As Single
+                Dim layername_length As Single
                 'calculate length of string
-                strlenn = Len(layernames(form2.Layout_MB.Text))
+                layername_length = Len(layernames(form2.Layout_MB.Text))
                 'calculations to adjust for pad length to display correctly
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
-                layout_App.ProcessParameter(3407, layernames(form2.Layout_MB.Text) & Space(31 - strlenn) _
+                layout_App.ProcessParameter(3407, layernames(form2.Layout_MB.Text) & Space(31 - layername_length) _
                 & CStr(360) & Space(1) & CStr(0))
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             End If
         End If
         If Routerswitch.Checked = True Then
-            Dim obj, file As Object
-            obj = CreateObject("scripting.filesystemobject", "")
-            file = obj.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-            file.writeline("Application.OpenOptionsDialog()")
-            file.writeline("DlgRoutingOptions.OnAmplitudeChange()")
-            file.writeline("DlgRoutingOptions.OnGapChange()")
-            file.writeline("DlgOptions.ActiveTab = ""Display""")
+            Dim objFSO, objTextFile As Object
+            objFSO = CreateObject("scripting.filesystemobject", "")
+            objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+            objTextFile.writeline("Application.OpenOptionsDialog()")
+            objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+            objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
+            objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
             If checkMB.Checked = True Then
-                file.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_MB.Text & """,""""" & ") = ""1""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_MB.Text & """,""""" & ") = ""1""")
             Else
-                file.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_MB.Text & """,""""" & ") = ""0""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_MB.Text & """,""""" & ") = ""0""")
             End If
-            file.writeline("DlgOptions.Ok.Click()")
-            file.close()
+            objTextFile.writeline("DlgOptions.Ok.Click()")
+            objTextFile.close()
             router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
     End Sub
@@ -171,45 +171,45 @@ Partial Public Class Router_Viewtoolbar
     Private Sub checkPT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkPT.CheckedChanged
         If Layoutswitch.Checked = True AndAlso disable_button_change = False Then
             If checkPT.Checked = True Then
-                Dim strlenn As Single
+                Dim layername_length As Single
                 'calculate length of string
-                strlenn = Len(layernames(form2.Layout_PT.Text))
+                layername_length = Len(layernames(form2.Layout_PT.Text))
                 'calculations to adjust for pad length to display correctly
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
                 ' The PT layer name must also be 31 characters or fewer for the padding to work.
-                layout_App.ProcessParameter(3407, layernames(form2.Layout_PT.Text) & Space(31 - strlenn) _
+                layout_App.ProcessParameter(3407, layernames(form2.Layout_PT.Text) & Space(31 - layername_length) _
                 & CStr(360) & Space(1) & CStr(1))
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             Else
-                Dim strlenn As Single
+                Dim layername_length As Single
                 'calculate length of string
-                strlenn = Len(layernames(form2.Layout_PT.Text))
+                layername_length = Len(layernames(form2.Layout_PT.Text))
                 'calculations to adjust for pad length to display correctly
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
-                layout_App.ProcessParameter(3407, layernames(form2.Layout_PT.Text) & Space(31 - strlenn) _
+                layout_App.ProcessParameter(3407, layernames(form2.Layout_PT.Text) & Space(31 - layername_length) _
                 & CStr(360) & Space(1) & CStr(0))
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             End If
         End If
         If Routerswitch.Checked = True Then
-            Dim obj, file As Object
-            obj = CreateObject("scripting.filesystemobject", "")
-            file = obj.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-            file.writeline("Application.OpenOptionsDialog()")
-            file.writeline("DlgRoutingOptions.OnAmplitudeChange()")
-            file.writeline("DlgRoutingOptions.OnGapChange()")
-            file.writeline("DlgOptions.ActiveTab = ""Display""")
+            Dim objFSO, objTextFile As Object
+            objFSO = CreateObject("scripting.filesystemobject", "")
+            objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+            objTextFile.writeline("Application.OpenOptionsDialog()")
+            objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+            objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
+            objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
             If checkPT.Checked = True Then
-                file.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_PT.Text & """,""""" & ") = ""1""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_PT.Text & """,""""" & ") = ""1""")
             Else
-                file.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_PT.Text & """,""""" & ") = ""0""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_PT.Text & """,""""" & ") = ""0""")
             End If
-            file.writeline("DlgOptions.Ok.Click()")
-            file.close()
+            objTextFile.writeline("DlgOptions.Ok.Click()")
+            objTextFile.close()
             router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
     End Sub
@@ -220,45 +220,45 @@ Partial Public Class Router_Viewtoolbar
     Private Sub checkPB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkPB.CheckedChanged
         If Layoutswitch.Checked = True AndAlso disable_button_change = False Then
             If checkPB.Checked = True Then
-                Dim strlenn As Single
+                Dim layername_length As Single
                 'calculate length of string
-                strlenn = Len(layernames(form2.Layout_PB.Text))
+                layername_length = Len(layernames(form2.Layout_PB.Text))
                 'calculations to adjust for pad length to display correctly
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
                 ' The PB layer name must also be 31 characters or fewer for the padding to work.
-                layout_App.ProcessParameter(3407, layernames(form2.Layout_PB.Text) & Space(31 - strlenn) _
+                layout_App.ProcessParameter(3407, layernames(form2.Layout_PB.Text) & Space(31 - layername_length) _
                 & CStr(360) & Space(1) & CStr(1))
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             Else
-                Dim strlenn As Single
+                Dim layername_length As Single
                 'calculate length of string
-                strlenn = Len(layernames(form2.Layout_PB.Text))
+                layername_length = Len(layernames(form2.Layout_PB.Text))
                 'calculations to adjust for pad length to display correctly
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
-                layout_App.ProcessParameter(3407, layernames(form2.Layout_PB.Text) & Space(31 - strlenn) _
+                layout_App.ProcessParameter(3407, layernames(form2.Layout_PB.Text) & Space(31 - layername_length) _
                 & CStr(360) & Space(1) & CStr(0))
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             End If
         End If
         If Routerswitch.Checked = True Then
-            Dim obj, file As Object
-            obj = CreateObject("scripting.filesystemobject", "")
-            file = obj.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-            file.writeline("Application.OpenOptionsDialog()")
-            file.writeline("DlgRoutingOptions.OnAmplitudeChange()")
-            file.writeline("DlgRoutingOptions.OnGapChange()")
-            file.writeline("DlgOptions.ActiveTab = ""Display""")
+            Dim objFSO, objTextFile As Object
+            objFSO = CreateObject("scripting.filesystemobject", "")
+            objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+            objTextFile.writeline("Application.OpenOptionsDialog()")
+            objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+            objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
+            objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
             If checkPB.Checked = True Then
-                file.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_PB.Text & """,""""" & ") = ""1""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_PB.Text & """,""""" & ") = ""1""")
             Else
-                file.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_PB.Text & """,""""" & ") = ""0""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(""" & form2.Router_PB.Text & """,""""" & ") = ""0""")
             End If
-            file.writeline("DlgOptions.Ok.Click()")
-            file.close()
+            objTextFile.writeline("DlgOptions.Ok.Click()")
+            objTextFile.close()
             router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
     End Sub

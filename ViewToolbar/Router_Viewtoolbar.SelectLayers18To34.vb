@@ -12,8 +12,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L18")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             ' Passing True lets createtextfile overwrite the file left by the previous click.
             ' Every handler writes this same file, so it only ever holds the most recent layer.
@@ -42,8 +40,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L19")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 19)
@@ -64,8 +60,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L20")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 20)
@@ -85,8 +79,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L21")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 21)
@@ -106,8 +98,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L22")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 22)
@@ -127,8 +117,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L23")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 23)
@@ -148,8 +136,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L24")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 24)
@@ -169,8 +155,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L25")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 25)
@@ -190,8 +174,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L26")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 26)
@@ -211,8 +193,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L27")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 27)
@@ -232,8 +212,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L28")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 28)
@@ -253,8 +231,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L29")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 29)
@@ -274,8 +250,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L30")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 30)
@@ -295,8 +269,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L31")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 31)
@@ -316,8 +288,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L32")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 32)
@@ -336,8 +306,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L33")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 33)
@@ -357,8 +325,6 @@ Partial Public Class Router_Viewtoolbar
             layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L34")
         End If
         If Me.Routerswitch.Checked = True Then
-            Dim filename As String
-            filename = Application.StartupPath & "\viewtoolbar.MCR"
             _txtFSO = CreateObject("scripting.filesystemobject")
             _txtFile = _txtFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
             _txtFile.writeline("MainView.ActiveLayer =" & 34)

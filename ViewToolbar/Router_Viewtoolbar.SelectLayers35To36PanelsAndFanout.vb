@@ -8,16 +8,14 @@ Partial Public Class Router_Viewtoolbar
         End If
 
         If Routerswitch.Checked Then
-            Dim routerfilename As String
-            routerfilename = Application.StartupPath & "\viewtoolbar.MCR"
-            Dim f As Object
-            Dim fs As Object
-            f = CreateObject("scripting.filesystemobject")
+            Dim objFSO As Object
+            Dim objTextFile As Object
+            objFSO = CreateObject("scripting.filesystemobject")
             ' Passing True overwrites the macro file, so it only ever holds the single line for
             ' the latest layer choice.
-            fs = f.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-            fs.writeline("MainView.ActiveLayer =" & 35)
-            fs.close()
+            objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+            objTextFile.writeline("MainView.ActiveLayer =" & 35)
+            objTextFile.close()
             ' The macro is run from the same file just written, so the file must be closed first.
             router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
@@ -31,14 +29,12 @@ Partial Public Class Router_Viewtoolbar
         End If
 
         If Routerswitch.Checked Then
-            Dim routerfilename As String
-            routerfilename = Application.StartupPath & "\viewtoolbar.MCR"
-            Dim f As Object
-            Dim fs As Object
-            f = CreateObject("scripting.filesystemobject")
-            fs = f.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-            fs.writeline("MainView.ActiveLayer =" & 36)
-            fs.close()
+            Dim objFSO As Object
+            Dim objTextFile As Object
+            objFSO = CreateObject("scripting.filesystemobject")
+            objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+            objTextFile.writeline("MainView.ActiveLayer =" & 36)
+            objTextFile.close()
             router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
         Time_used = CStr(CDbl(Time_used) + 1)

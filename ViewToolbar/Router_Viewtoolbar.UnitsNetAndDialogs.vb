@@ -88,7 +88,7 @@ Partial Public Class Router_Viewtoolbar
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Net_select.Click
+    Private Sub Net_select_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Net_select.Click
 
         ' These are typed As Object, so every member call below is late bound and relies on Option
         ' Strict Off.
@@ -321,7 +321,7 @@ Partial Public Class Router_Viewtoolbar
         End If
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pour_manager.Click
+    Private Sub Pour_manager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pour_manager.Click
 
         If Layoutswitch.Checked = True Then
             ' ProcessCommand takes a numeric command id of the layout editor. Each button here

@@ -28,24 +28,24 @@ Partial Public Class Router_Viewtoolbar
         Else
 
 
-            Dim nm, fs As Object
+            Dim objTextFile, objFSO As Object
 
             Dim strmacroFile As String
 
 
             strmacroFile = Application.StartupPath + "\viewtoolbar.MCR"
 
-            fs = CreateObject("scripting.filesystemobject")
+            objFSO = CreateObject("scripting.filesystemobject")
 
             ' Passing True overwrites any existing file, so each click replaces the previous
             ' macro.
-            nm = fs.createtextfile(Application.StartupPath + "\viewtoolbar.MCR", True)
+            objTextFile = objFSO.createtextfile(Application.StartupPath + "\viewtoolbar.MCR", True)
 
-            nm.writeline("Application.ExecuteCommand(""Verify Design"")")
+            objTextFile.writeline("Application.ExecuteCommand(""Verify Design"")")
 
 
             ' The file is closed before RunMacro so the written lines are flushed to disk first.
-            nm.close()
+            objTextFile.close()
 
             router_App.RunMacro(strmacroFile, "Macro1")
         End If
@@ -60,24 +60,24 @@ Partial Public Class Router_Viewtoolbar
         Else
 
 
-            Dim nm, fs As Object
+            Dim objTextFile, objFSO As Object
 
             Dim strmacroFile As String
 
 
             strmacroFile = Application.StartupPath + "\viewtoolbar.MCR"
 
-            fs = CreateObject("scripting.filesystemobject")
+            objFSO = CreateObject("scripting.filesystemobject")
 
-            nm = fs.createtextfile(Application.StartupPath + "\viewtoolbar.MCR", True)
+            objTextFile = objFSO.createtextfile(Application.StartupPath + "\viewtoolbar.MCR", True)
 
-            nm.writeline("Application.OpenOptionsDialog()")
+            objTextFile.writeline("Application.OpenOptionsDialog()")
 
             ' Chr(34) wraps Global in double quotes inside the macro text.
-            nm.writeline("DlgOptions.ActiveTab = " + Chr(34) + "Global" + Chr(34))
+            objTextFile.writeline("DlgOptions.ActiveTab = " + Chr(34) + "Global" + Chr(34))
 
 
-            nm.close()
+            objTextFile.close()
 
             router_App.RunMacro(strmacroFile, "Macro1")
 

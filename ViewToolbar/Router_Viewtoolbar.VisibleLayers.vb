@@ -433,33 +433,32 @@ Partial Public Class Router_Viewtoolbar
                 End If
 
                 disable_button_change = False
-                Dim fname As String = Application.StartupPath & "\viewtoolbar.MCR"
-                Dim fso As Object
-                Dim rv As Object
-                fso = CreateObject("scripting.filesystemobject")
+                Dim objFSO As Object
+                Dim objTextFile As Object
+                objFSO = CreateObject("scripting.filesystemobject")
                 ' The file is overwritten on every click, so the macro only ever holds this
                 ' click's steps.
-                rv = fso.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
-                rv.writeline("Application.OpenOptionsDialog()")
+                objTextFile = objFSO.createtextfile(Application.StartupPath & "\viewtoolbar.MCR", True)
+                objTextFile.writeline("Application.OpenOptionsDialog()")
 
-                rv.writeline("DlgRoutingOptions.OnAmplitudeChange()")
-                rv.writeline("DlgRoutingOptions.OnGapChange()")
+                objTextFile.writeline("DlgRoutingOptions.OnAmplitudeChange()")
+                objTextFile.writeline("DlgRoutingOptions.OnGapChange()")
 
-                rv.writeline("DlgOptions.ActiveTab = ""Display""")
+                objTextFile.writeline("DlgOptions.ActiveTab = ""Display""")
 
                 ' Rows of the colour grid are the layer number plus one, e.g. layer 5 writes
                 ' DlgDisplayOptions.Colors.Cell(6,"") = "1". The previous layer is switched off
                 ' before the new one is switched on, so clicking the same layer twice leaves it
                 ' on.
-                If yesswitch.Checked = True Then rv.writeline("DlgDisplayOptions.Colors.Cell(" & last_layer_clicked + 1 & ",""" & """" & ") = ""0""")
-                rv.writeline("DlgDisplayOptions.Colors.Cell(" & layer_clicked + 1 & ",""" & """" & ") = ""1""")
+                If yesswitch.Checked = True Then objTextFile.writeline("DlgDisplayOptions.Colors.Cell(" & last_layer_clicked + 1 & ",""" & """" & ") = ""0""")
+                objTextFile.writeline("DlgDisplayOptions.Colors.Cell(" & layer_clicked + 1 & ",""" & """" & ") = ""1""")
                 If form2.Active2Front.Checked = True Then
-                    rv.writeline("MainView.ActiveLayer =" & layer_clicked)
+                    objTextFile.writeline("MainView.ActiveLayer =" & layer_clicked)
                 End If
 
-                rv.writeline("DlgOptions.Ok.Click()")
+                objTextFile.writeline("DlgOptions.Ok.Click()")
 
-                rv.close()
+                objTextFile.close()
 
                 router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
                 ' Only this branch updates last_layer_clicked. Clicks handled by the layout branch

@@ -59,7 +59,7 @@ Partial Public Class Router_Viewtoolbar
     Friend WithEvents select_L3 As Button
     Friend WithEvents select_L2 As Button
     Friend WithEvents select_L1 As Button
-    Friend WithEvents picturebox3 As LinkLabel
+    Friend WithEvents Mail_link As LinkLabel
     Friend WithEvents PictureBox1 As PictureBox
     Friend WithEvents Button3 As Button
     Friend WithEvents Button2 As Button
@@ -144,7 +144,6 @@ Partial Public Class Router_Viewtoolbar
     ''' </summary>
     Dim form2 As New Form2
     Private line2 As Integer
-    Private test As String 'can be assigned new data for a variable
     ''' <summary>
     ''' Starts at 1, not 0.
     ''' </summary>

@@ -115,7 +115,7 @@ Public Class PanelTests
 
         Dim onLinkClicked = GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance)
         Assert.Equal({"Unable to open link to:" & vbCrLf & "mailto:info@vendor.example"},
-                     Answering(Sub() onLinkClicked.Invoke(f.picturebox3, {New LinkLabelLinkClickedEventArgs(f.picturebox3.Links(0))})))
+                     Answering(Sub() onLinkClicked.Invoke(f.Mail_link, {New LinkLabelLinkClickedEventArgs(f.Mail_link.Links(0))})))
         f.Close()
     End Sub
 
