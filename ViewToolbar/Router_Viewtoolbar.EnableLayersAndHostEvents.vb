@@ -310,7 +310,7 @@ Partial Public Class Router_Viewtoolbar
         End If
         ' Slot 0 holds an empty string, so layernames(n) is the name of layer n. If the design
         ' reports no layers, the array keeps only slot 0.
-        numDocLayers = CType(layout_doc.LayerCount, Object)
+        numDocLayers = layout_doc.LayerCount
         Dim I_Lay As Object
         I_Lay = CInt(0)
         ReDim Preserve layernames(CInt(I_Lay))
@@ -331,7 +331,7 @@ Partial Public Class Router_Viewtoolbar
 
             'Connecting to a running Router Application, if available
             On Error GoTo 1
-            router_App = CType(GetObject(, "blazerouter.Application"), BlazeRouter.Application)
+            router_App = GetObject(, "blazerouter.Application")
 
             router_doc = router_App.ActiveDocument
 

@@ -15,7 +15,7 @@ Partial Public Class Router_Viewtoolbar
         Dim f1
         Dim f2
 
-        objs = CType(layout_doc, PowerPCB.IPowerPCBDoc).GetObjects(PowerPCB.PPcbObjectType.ppcbObjectTypePin, "", True)
+        objs = layout_doc.GetObjects(PowerPCB.PPcbObjectType.ppcbObjectTypePin, "", True)
         For Each VIA_Obj In objs
 
 
@@ -66,7 +66,7 @@ Partial Public Class Router_Viewtoolbar
                 objTextFile.writeline("COMMAND 292 # CLI_END")
                 objTextFile.writeline("END")
                 objTextFile.close
-                CType(layout_App, PowerPCB.IPowerPCBApp).RunMacro("C:\fanout.mcr", "Macro1")
+                layout_App.RunMacro("C:\fanout.mcr", "Macro1")
 
                 objFSO = CreateObject("scripting.filesystemobject")
                 ' Run after each fanout macro, this macro has nothing between BEGIN and END.
@@ -79,7 +79,7 @@ Partial Public Class Router_Viewtoolbar
                 objTextFile.writeline("BEGIN")
                 objTextFile.writeline("END")
                 objTextFile.close
-                CType(layout_App, PowerPCB.IPowerPCBApp).RunMacro("C:\dummy.mcr", "Macro1")
+                layout_App.RunMacro("C:\dummy.mcr", "Macro1")
 
 
             End If
@@ -99,7 +99,7 @@ Partial Public Class Router_Viewtoolbar
         Dim f1
         Dim f2
 
-        objs = CType(router_doc, BlazeRouter.IBlazeRouterDocument).GetObjects(BlazeRouter.BlazeObjectType.blazeObjectTypePin, "", True)
+        objs = router_doc.GetObjects(BlazeRouter.BlazeObjectType.blazeObjectTypePin, "", True)
 
         For Each VIA_Obj In objs
             If VIA_Obj.net IsNot Nothing Then
@@ -118,7 +118,7 @@ Partial Public Class Router_Viewtoolbar
                 objTextFile.writeline("Application.ExecuteCommand(""Set Layer"", " & DRILL_END & ")")
                 objTextFile.writeline(" Application.ExecuteCommand(""End Routing"")")
                 objTextFile.close
-                CType(router_App, BlazeRouter.IBlazeRouterApplication).RunMacro("C:\fanout.mcr", "Macro1")
+                router_App.RunMacro("C:\fanout.mcr", "Macro1")
             End If
             On Error Resume Next
         Next
@@ -134,7 +134,7 @@ Partial Public Class Router_Viewtoolbar
         Dim f1
         Dim f2
 
-        objs = CType(layout_doc, PowerPCB.IPowerPCBDoc).GetObjects(PowerPCB.PPcbObjectType.ppcbObjectTypePin, "", True)
+        objs = layout_doc.GetObjects(PowerPCB.PPcbObjectType.ppcbObjectTypePin, "", True)
 
         For Each VIA_Obj In objs
             If VIA_Obj.net IsNot Nothing Then
@@ -147,11 +147,11 @@ Partial Public Class Router_Viewtoolbar
                 ' The order matters: start point, command 290, end point, layer 12, then command
                 ' 292, the same numbers the recorded macro marks as CLI_ADD_ROUTE,
                 ' CurrentLayerParameterID and CLI_END.
-                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(45, "s " & padx & " " & pady)
-                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessCommand(290)
-                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(45, "s " & f1 & " " & f2)
-                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(12, DRILL_END)
-                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessCommand(292)
+                layout_App.ProcessParameter(45, "s " & padx & " " & pady)
+                layout_App.ProcessCommand(290)
+                layout_App.ProcessParameter(45, "s " & f1 & " " & f2)
+                layout_App.ProcessParameter(12, DRILL_END)
+                layout_App.ProcessCommand(292)
                 layout_App.Preference("InteractiveMode") = True
             End If
         Next
@@ -167,16 +167,16 @@ Partial Public Class Router_Viewtoolbar
             ' While this flag is set the layout tool gets no commands, though Time_used still
             ' counts the change.
             If disable_button_change = False Then
-                CType(layout_App, PowerPCB.IPowerPCBApp).set_Preference("InteractiveMode", False)
-                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessCommand(131)
+                layout_App.Preference("InteractiveMode") = False
+                layout_App.ProcessCommand(131)
                 If (CheckBox_Pads.Checked = True) Then
-                    CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(3406, "343 1")
+                    layout_App.ProcessParameter(3406, "343 1")
                 Else
-                    CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(3406, "343 0")
+                    layout_App.ProcessParameter(3406, "343 0")
                 End If
-                CType(layout_App, PowerPCB.IPowerPCBApp).ProcessParameter(3401, "")
+                layout_App.ProcessParameter(3401, "")
                 ' Interactive mode is set back to True here, not to whatever it was before.
-                CType(layout_App, PowerPCB.IPowerPCBApp).set_Preference("InteractiveMode", True)
+                layout_App.Preference("InteractiveMode") = True
             End If
         Else
             objFSO = CreateObject("scripting.filesystemobject")
@@ -194,7 +194,7 @@ Partial Public Class Router_Viewtoolbar
             End If
             objTextFile.writeline("DlgOptions.Ok.Click()")
             objTextFile.close
-            CType(router_App, BlazeRouter.IBlazeRouterApplication).RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
+            router_App.RunMacro(Application.StartupPath & "\viewtoolbar.MCR", "Macro1")
         End If
         ' Time_used is kept as text, so it must parse as a number for this increment to work.
         Time_used = CStr(CDbl(Time_used) + 1)

@@ -239,7 +239,7 @@ ER1:
             Me.line = myinifile.readline
 
             ' Only the exact text "True" sets a flag. Any other text, including "true", clears it.
-            If CStr(line) = "True" Then
+            If line = "True" Then
                 form2.Query_Layout.Checked = True
             Else
                 form2.Query_Layout.Checked = False
@@ -247,7 +247,7 @@ ER1:
 
             Me.line = myinifile.readline
 
-            If CStr(line) = "True" Then
+            If line = "True" Then
                 form2.Active2Front.Checked = True
             Else
                 form2.Active2Front.Checked = False
@@ -257,7 +257,7 @@ ER1:
 
             ' With all layers active, the layer-count toggle replaces the layer 19 button and
             ' checkbox. Otherwise the layer 19 controls are shown instead.
-            If CStr(line) = "True" Then
+            If line = "True" Then
 
                 form2.All_Layers_Active.Checked = True
                 Elect_layer_count_toggle.Visible = True
@@ -273,7 +273,7 @@ ER1:
             End If
             Me.line = myinifile.readline
 
-            If CStr(line) = "True" Then
+            If line = "True" Then
                 form2.Max_layer_mode.Checked = True
             Else
                 form2.Max_layer_mode.Checked = False

@@ -22,7 +22,7 @@ Partial Public Class Router_Viewtoolbar
                 ' column 32. A name longer than 31 characters gives Space a negative count, which
                 ' raises an error.
                 layout_App.ProcessParameter(3407, layernames(form2.Layout_AB.Text) & Space(31 - layername_length) _
-                & CStr(360) & Space(1) & CStr(1))
+                & "360" & Space(1) & "1")
                 layout_App.ProcessParameter(3401, "")
                 ' Interactive mode is switched back on only after the last parameter, so the whole
                 ' command sequence runs with it off.
@@ -35,7 +35,7 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
                 layout_App.ProcessParameter(3407, layernames(form2.Layout_AB.Text) & Space(31 - layername_length) _
-                & CStr(360) & Space(1) & CStr(0))
+                & "360" & Space(1) & "0")
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             End If
@@ -81,7 +81,7 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.ProcessCommand(131)
                 ' The MT layer name must also be 31 characters or fewer for the padding to work.
                 layout_App.ProcessParameter(3407, layernames(form2.Layout_MT.Text) & Space(31 - layername_length) _
-                & CStr(360) & Space(1) & CStr(1))
+                & "360" & Space(1) & "1")
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             Else
@@ -92,7 +92,7 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
                 layout_App.ProcessParameter(3407, layernames(form2.Layout_MT.Text) & Space(31 - layername_length) _
-                & CStr(360) & Space(1) & CStr(0))
+                & "360" & Space(1) & "0")
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             End If
@@ -130,7 +130,7 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.ProcessCommand(131)
                 ' The MB layer name must also be 31 characters or fewer for the padding to work.
                 layout_App.ProcessParameter(3407, layernames(form2.Layout_MB.Text) & Space(31 - layername_length) _
-                & CStr(360) & Space(1) & CStr(1))
+                & "360" & Space(1) & "1")
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             Else
@@ -141,7 +141,7 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
                 layout_App.ProcessParameter(3407, layernames(form2.Layout_MB.Text) & Space(31 - layername_length) _
-                & CStr(360) & Space(1) & CStr(0))
+                & "360" & Space(1) & "0")
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             End If
@@ -179,7 +179,7 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.ProcessCommand(131)
                 ' The PT layer name must also be 31 characters or fewer for the padding to work.
                 layout_App.ProcessParameter(3407, layernames(form2.Layout_PT.Text) & Space(31 - layername_length) _
-                & CStr(360) & Space(1) & CStr(1))
+                & "360" & Space(1) & "1")
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             Else
@@ -190,7 +190,7 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
                 layout_App.ProcessParameter(3407, layernames(form2.Layout_PT.Text) & Space(31 - layername_length) _
-                & CStr(360) & Space(1) & CStr(0))
+                & "360" & Space(1) & "0")
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             End If
@@ -228,7 +228,7 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.ProcessCommand(131)
                 ' The PB layer name must also be 31 characters or fewer for the padding to work.
                 layout_App.ProcessParameter(3407, layernames(form2.Layout_PB.Text) & Space(31 - layername_length) _
-                & CStr(360) & Space(1) & CStr(1))
+                & "360" & Space(1) & "1")
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             Else
@@ -239,7 +239,7 @@ Partial Public Class Router_Viewtoolbar
                 layout_App.Preference("InteractiveMode") = False
                 layout_App.ProcessCommand(131)
                 layout_App.ProcessParameter(3407, layernames(form2.Layout_PB.Text) & Space(31 - layername_length) _
-                & CStr(360) & Space(1) & CStr(0))
+                & "360" & Space(1) & "0")
                 layout_App.ProcessParameter(3401, "")
                 layout_App.Preference("InteractiveMode") = True
             End If

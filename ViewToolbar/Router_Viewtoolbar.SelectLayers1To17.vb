@@ -9,7 +9,7 @@ Partial Public Class Router_Viewtoolbar
     Private Sub select_L1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L1.Click
         ' The layout editor takes the layer by name ("L" plus its number) directly, with no file
         ' involved.
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L1")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L1")
 
         ' This is a separate test, not an else branch. If neither switch is checked, no layer
         ' changes but the click is still counted.
@@ -43,7 +43,7 @@ Partial Public Class Router_Viewtoolbar
     ''' it works as layer 1 does.
     ''' </summary>
     Private Sub select_L2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L2.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L2")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L2")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -61,7 +61,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 3: "L3" for the layout editor, 3 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L3.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L3")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L3")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -79,7 +79,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 4: "L4" for the layout editor, 4 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L4.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L4")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L4")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -97,7 +97,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 5: "L5" for the layout editor, 5 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L5.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L5")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L5")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -115,7 +115,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 6: "L6" for the layout editor, 6 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L6.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L6")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L6")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -133,7 +133,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 7: "L7" for the layout editor, 7 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L7.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L7")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L7")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -151,7 +151,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 8: "L8" for the layout editor, 8 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L8.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L8")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L8")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -169,7 +169,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 9: "L9" for the layout editor, 9 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L9.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L9")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L9")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -187,7 +187,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 10: "L10" for the layout editor, 10 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L10.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L10")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L10")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -205,7 +205,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 11: "L11" for the layout editor, 11 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L11.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L11")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L11")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -223,7 +223,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 12: "L12" for the layout editor, 12 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L12.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L12")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L12")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -241,7 +241,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 13: "L13" for the layout editor, 13 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L13.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L13")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L13")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -259,7 +259,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 14: "L14" for the layout editor, 14 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L14.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L14")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L14")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -277,7 +277,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 15: "L15" for the layout editor, 15 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L15.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L15")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L15")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -295,7 +295,7 @@ Partial Public Class Router_Viewtoolbar
     ''' Layer 16: "L16" for the layout editor, 16 for the router. Otherwise as layer 1.
     ''' </summary>
     Private Sub select_L16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L16.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L16")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L16")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")
@@ -314,7 +314,7 @@ Partial Public Class Router_Viewtoolbar
     ''' layer 1.
     ''' </summary>
     Private Sub select_L17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L17.Click
-        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(&H2D, "L17")
+        If Layoutswitch.Checked = True Then layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L17")
         If Routerswitch.Checked = True Then
             Dim appPath As String = Application.StartupPath + "\viewtoolbar.MCR"
             Dim fso = CreateObject("scripting.filesystemobject")

@@ -4,7 +4,7 @@ Partial Public Class Router_Viewtoolbar
 #Region "Layer Selection"
     Private Sub select_L35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L35.Click
         If Layoutswitch.Checked Then
-            layout_App.ProcessParameter(45, "L35")
+            layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L35")
         End If
 
         If Routerswitch.Checked Then
@@ -25,7 +25,7 @@ Partial Public Class Router_Viewtoolbar
     End Sub
     Private Sub select_L36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles select_L36.Click
         If Layoutswitch.Checked Then
-            layout_App.ProcessParameter(45, "L36")
+            layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L36")
         End If
 
         If Routerswitch.Checked Then

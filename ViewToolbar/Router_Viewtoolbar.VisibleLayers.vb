@@ -13,7 +13,7 @@ Partial Public Class Router_Viewtoolbar
         If form2.Query_Layout.Checked = True Then
             ' The export is written next to the executable and read back below, and each refresh
             ' overwrites it.
-            layout_doc.ExportASCII(Application.StartupPath + "\layerexport.asc", CType(8192, PowerPCB.PPcbASCIISections), CType(0, PowerPCB.PPcbASCIIVersion), CType(0, PowerPCB.PPcbAttrFlags))
+            layout_doc.ExportASCII(Application.StartupPath + "\layerexport.asc", PowerPCB.PPcbASCIISections.ppcbASCIISectionMisc, PowerPCB.PPcbASCIIVersion.ppcbASCIIVerCurrent, PowerPCB.PPcbAttrFlags.ppcbAttrNone)
 
             ' This is set before any box is unticked, so code guarded by disable_button_change,
             ' such as activate_layer, does nothing while the state is loaded.
@@ -68,9 +68,9 @@ Partial Public Class Router_Viewtoolbar
             checkDD.Checked = False
 
             ' Any other unit value leaves the label as it was.
-            If layout_doc.unit = CType(2, PowerPCB.PPcbUnit) Then Units_toggle.Text = "Mils"
-            If layout_doc.unit = CType(3, PowerPCB.PPcbUnit) Then Units_toggle.Text = "Inch"
-            If layout_doc.unit = CType(4, PowerPCB.PPcbUnit) Then Units_toggle.Text = "mm"
+            If layout_doc.unit = PowerPCB.PPcbUnit.ppcbUnitMils Then Units_toggle.Text = "Mils"
+            If layout_doc.unit = PowerPCB.PPcbUnit.ppcbUnitInch Then Units_toggle.Text = "Inch"
+            If layout_doc.unit = PowerPCB.PPcbUnit.ppcbUnitMetric Then Units_toggle.Text = "mm"
 
             fsob = CreateObject("scripting.filesystemobject")
 
@@ -342,7 +342,7 @@ Partial Public Class Router_Viewtoolbar
 
                 If form2.Active2Front.Checked = True Then
                     ' The layer is passed as "L" plus its number, e.g. "L5".
-                    layout_App.ProcessParameter(45, "L" & layer_clicked)
+                    layout_App.ProcessParameter(PowerPCB.PCBPARAMETER.pcbChangeActiveLayerWithPick, "L" & layer_clicked)
                 End If
 
                 layout_App.ProcessParameter(3401, "")
