@@ -1,7 +1,5 @@
-Imports PowerPCB
+Imports System.IO
 
-Imports System.io
-Imports BlazeRouter
 Partial Public Class Router_Viewtoolbar
     Inherits System.Windows.Forms.Form
 

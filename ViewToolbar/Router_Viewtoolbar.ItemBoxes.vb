@@ -1,5 +1,3 @@
-Imports System.Runtime.InteropServices
-
 Partial Public Class Router_Viewtoolbar
     Inherits System.Windows.Forms.Form
 

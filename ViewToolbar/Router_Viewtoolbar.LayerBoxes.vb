@@ -1,8 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports System
-Imports System.Windows.Forms
 Partial Public Class Router_Viewtoolbar
 	Inherits System.Windows.Forms.Form
 	

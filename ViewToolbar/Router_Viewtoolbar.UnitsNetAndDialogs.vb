@@ -1,16 +1,5 @@
 Option Strict Off
 
-Imports System.Windows.Forms.Form
-Imports System.Runtime.CompilerServices
-
-Imports System.Runtime.InteropServices.Marshal
-
-Imports System.Data.OleDb
-Imports System.Data.DataSet
-
-Imports System.Math
-
-
 Partial Public Class Router_Viewtoolbar
     Inherits System.Windows.Forms.Form
 

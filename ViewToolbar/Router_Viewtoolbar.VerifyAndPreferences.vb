@@ -1,16 +1,4 @@
 Option Explicit
-Imports Microsoft.VisualBasic
-Imports Microsoft.Win32
-Imports System.Math
-Imports System.IO.Directory
-Imports System
-Imports System.IO.File
-Imports System.Drawing
-Imports System.Convert
-Imports System.Char
-Imports System.Data.OleDb
-Imports Microsoft.VisualBasic.FileIO.FileSystem
-
 
 Partial Public Class Router_Viewtoolbar
     Inherits System.Windows.Forms.Form

@@ -1,6 +1,3 @@
-Imports System.Math
-
-
 Partial Public Class Router_Viewtoolbar
     Inherits System.Windows.Forms.Form
 

@@ -1,13 +1,5 @@
 Option Explicit On
 
-
-Imports BlazeRouter
-Imports PowerPCB
-Imports System
-Imports Microsoft.VisualBasic.ControlChars
-Imports Microsoft.VisualBasic
-Imports Microsoft.Win32
-
 Partial Public Class Router_Viewtoolbar
     Inherits System.Windows.Forms.Form
 
