@@ -311,9 +311,7 @@ Partial Public Class Router_Viewtoolbar
         ' Slot 0 holds an empty string, so layernames(n) is the name of layer n. If the design
         ' reports no layers, the array keeps only slot 0.
         numDocLayers = layout_doc.LayerCount
-        Dim I_Lay As Object
-        I_Lay = CInt(0)
-        ReDim Preserve layernames(CInt(I_Lay))
+        ReDim Preserve layernames(0)
         layernames(0) = ""
         Dim I_Lay2 As Object
         For I_Lay2 = 1 To numDocLayers
